@@ -1,0 +1,204 @@
+Imports System.Data.SqlServerCe
+
+Partial Public Class DATABASE
+
+#Region "Intervento"
+    ''' <summary>
+    ''' Adds one row to nometabella from exactly 73 values, given in the same order as the columns
+    ''' in nomeelencocolonne. Inserisci_77 takes 77 values, and the two methods differ only in that
+    ''' count.
+    ''' </summary>
+    Public Sub Inserisci_73(ByVal nometabella As String, ByVal nomeelencocolonne As String, ByVal PARAM_1, ByVal PARAM_2, ByVal PARAM_3, ByVal PARAM_4, ByVal PARAM_5, ByVal PARAM_6, ByVal PARAM_7, ByVal PARAM_8, ByVal PARAM_9, ByVal PARAM_10, ByVal PARAM_11, ByVal PARAM_12, ByVal PARAM_13, ByVal PARAM_14, ByVal PARAM_15, ByVal PARAM_16, ByVal PARAM_17, ByVal PARAM_18, ByVal PARAM_19, ByVal PARAM_20, ByVal PARAM_21, ByVal PARAM_22, ByVal PARAM_23, ByVal PARAM_24, ByVal PARAM_25, ByVal PARAM_26, ByVal PARAM_27, ByVal PARAM_28, ByVal PARAM_29, ByVal PARAM_30, ByVal PARAM_31, ByVal PARAM_32, ByVal PARAM_33, ByVal PARAM_34, ByVal PARAM_35, ByVal PARAM_36, ByVal PARAM_37, ByVal PARAM_38, ByVal PARAM_39, ByVal PARAM_40, ByVal PARAM_41, ByVal PARAM_42, ByVal PARAM_43, ByVal PARAM_44, ByVal PARAM_45, ByVal PARAM_46, ByVal PARAM_47, ByVal PARAM_48, ByVal PARAM_49, ByVal PARAM_50, ByVal PARAM_51, ByVal PARAM_52, ByVal PARAM_53, ByVal PARAM_54, ByVal PARAM_55, ByVal PARAM_56, ByVal PARAM_57, ByVal PARAM_58, ByVal PARAM_59, ByVal PARAM_60, ByVal PARAM_61, ByVal PARAM_62, ByVal PARAM_63, ByVal PARAM_64, ByVal PARAM_65, ByVal PARAM_66, ByVal PARAM_67, ByVal PARAM_68, ByVal PARAM_69, ByVal PARAM_70, ByVal PARAM_71, ByVal PARAM_72, ByVal PARAM_73)
+        Dim str As String = "select * from " & nometabella & ""
+
+        ' A new command on each call starts with an empty Parameters collection, so values from an
+        ' earlier insert never carry over. connessione must already be assigned and open, because
+        ' this method does not open it and ExecuteNonQuery needs an open connection.
+        comando = New SqlCeCommand(str, connessione)
+        ' Only the values are bound. The table name and the column list go into the text as given,
+        ' so they must be valid names in this database. The list must name exactly 73 columns, in
+        ' the order of the values: PARAM_1 fills the first column and PARAM_73 the last. A list of
+        ' 72 or 74 names makes the engine reject the statement.
+        Dim sql As String = "insert into " & nometabella & " (" & nomeelencocolonne & ") values (@PARAM_1, @PARAM_2, @PARAM_3, @PARAM_4, @PARAM_5, @PARAM_6, @PARAM_7, @PARAM_8, @PARAM_9, @PARAM_10, @PARAM_11, @PARAM_12, @PARAM_13, @PARAM_14, @PARAM_15, @PARAM_16, @PARAM_17, @PARAM_18, @PARAM_19, @PARAM_20, @PARAM_21, @PARAM_22, @PARAM_23, @PARAM_24, @PARAM_25, @PARAM_26, @PARAM_27, @PARAM_28, @PARAM_29, @PARAM_30, @PARAM_31, @PARAM_32, @PARAM_33, @PARAM_34, @PARAM_35, @PARAM_36, @PARAM_37, @PARAM_38, @PARAM_39, @PARAM_40, @PARAM_41, @PARAM_42, @PARAM_43, @PARAM_44, @PARAM_45, @PARAM_46, @PARAM_47, @PARAM_48, @PARAM_49, @PARAM_50, @PARAM_51, @PARAM_52, @PARAM_53, @PARAM_54, @PARAM_55, @PARAM_56, @PARAM_57, @PARAM_58, @PARAM_59, @PARAM_60, @PARAM_61, @PARAM_62, @PARAM_63, @PARAM_64, @PARAM_65, @PARAM_66, @PARAM_67, @PARAM_68, @PARAM_69, @PARAM_70, @PARAM_71, @PARAM_72, @PARAM_73)"
+        ' The parameters are declared without a type, so any value can be passed. AddWithValue
+        ' takes the parameter's database type from the value's runtime type, so each value must
+        ' already have a type its target column accepts or can convert from.
+        comando.Parameters.AddWithValue("@PARAM_1", PARAM_1)
+        comando.Parameters.AddWithValue("@PARAM_2", PARAM_2)
+        comando.Parameters.AddWithValue("@PARAM_3", PARAM_3)
+        comando.Parameters.AddWithValue("@PARAM_4", PARAM_4)
+        comando.Parameters.AddWithValue("@PARAM_5", PARAM_5)
+        comando.Parameters.AddWithValue("@PARAM_6", PARAM_6)
+        comando.Parameters.AddWithValue("@PARAM_7", PARAM_7)
+        comando.Parameters.AddWithValue("@PARAM_8", PARAM_8)
+        comando.Parameters.AddWithValue("@PARAM_9", PARAM_9)
+        comando.Parameters.AddWithValue("@PARAM_10", PARAM_10)
+        comando.Parameters.AddWithValue("@PARAM_11", PARAM_11)
+        comando.Parameters.AddWithValue("@PARAM_12", PARAM_12)
+        comando.Parameters.AddWithValue("@PARAM_13", PARAM_13)
+        comando.Parameters.AddWithValue("@PARAM_14", PARAM_14)
+        comando.Parameters.AddWithValue("@PARAM_15", PARAM_15)
+        comando.Parameters.AddWithValue("@PARAM_16", PARAM_16)
+        comando.Parameters.AddWithValue("@PARAM_17", PARAM_17)
+        comando.Parameters.AddWithValue("@PARAM_18", PARAM_18)
+        comando.Parameters.AddWithValue("@PARAM_19", PARAM_19)
+        comando.Parameters.AddWithValue("@PARAM_20", PARAM_20)
+        comando.Parameters.AddWithValue("@PARAM_21", PARAM_21)
+        comando.Parameters.AddWithValue("@PARAM_22", PARAM_22)
+        comando.Parameters.AddWithValue("@PARAM_23", PARAM_23)
+        comando.Parameters.AddWithValue("@PARAM_24", PARAM_24)
+        comando.Parameters.AddWithValue("@PARAM_25", PARAM_25)
+        comando.Parameters.AddWithValue("@PARAM_26", PARAM_26)
+        comando.Parameters.AddWithValue("@PARAM_27", PARAM_27)
+        comando.Parameters.AddWithValue("@PARAM_28", PARAM_28)
+        comando.Parameters.AddWithValue("@PARAM_29", PARAM_29)
+        comando.Parameters.AddWithValue("@PARAM_30", PARAM_30)
+        comando.Parameters.AddWithValue("@PARAM_31", PARAM_31)
+        comando.Parameters.AddWithValue("@PARAM_32", PARAM_32)
+        comando.Parameters.AddWithValue("@PARAM_33", PARAM_33)
+        comando.Parameters.AddWithValue("@PARAM_34", PARAM_34)
+        comando.Parameters.AddWithValue("@PARAM_35", PARAM_35)
+        comando.Parameters.AddWithValue("@PARAM_36", PARAM_36)
+        comando.Parameters.AddWithValue("@PARAM_37", PARAM_37)
+        comando.Parameters.AddWithValue("@PARAM_38", PARAM_38)
+        comando.Parameters.AddWithValue("@PARAM_39", PARAM_39)
+        comando.Parameters.AddWithValue("@PARAM_40", PARAM_40)
+        comando.Parameters.AddWithValue("@PARAM_41", PARAM_41)
+        comando.Parameters.AddWithValue("@PARAM_42", PARAM_42)
+        comando.Parameters.AddWithValue("@PARAM_43", PARAM_43)
+        comando.Parameters.AddWithValue("@PARAM_44", PARAM_44)
+        comando.Parameters.AddWithValue("@PARAM_45", PARAM_45)
+        comando.Parameters.AddWithValue("@PARAM_46", PARAM_46)
+        comando.Parameters.AddWithValue("@PARAM_47", PARAM_47)
+        comando.Parameters.AddWithValue("@PARAM_48", PARAM_48)
+        comando.Parameters.AddWithValue("@PARAM_49", PARAM_49)
+        comando.Parameters.AddWithValue("@PARAM_50", PARAM_50)
+        comando.Parameters.AddWithValue("@PARAM_51", PARAM_51)
+        comando.Parameters.AddWithValue("@PARAM_52", PARAM_52)
+        comando.Parameters.AddWithValue("@PARAM_53", PARAM_53)
+        comando.Parameters.AddWithValue("@PARAM_54", PARAM_54)
+        comando.Parameters.AddWithValue("@PARAM_55", PARAM_55)
+        comando.Parameters.AddWithValue("@PARAM_56", PARAM_56)
+        comando.Parameters.AddWithValue("@PARAM_57", PARAM_57)
+        comando.Parameters.AddWithValue("@PARAM_58", PARAM_58)
+        comando.Parameters.AddWithValue("@PARAM_59", PARAM_59)
+        comando.Parameters.AddWithValue("@PARAM_60", PARAM_60)
+        comando.Parameters.AddWithValue("@PARAM_61", PARAM_61)
+        comando.Parameters.AddWithValue("@PARAM_62", PARAM_62)
+        comando.Parameters.AddWithValue("@PARAM_63", PARAM_63)
+        comando.Parameters.AddWithValue("@PARAM_64", PARAM_64)
+        comando.Parameters.AddWithValue("@PARAM_65", PARAM_65)
+        comando.Parameters.AddWithValue("@PARAM_66", PARAM_66)
+        comando.Parameters.AddWithValue("@PARAM_67", PARAM_67)
+        comando.Parameters.AddWithValue("@PARAM_68", PARAM_68)
+        comando.Parameters.AddWithValue("@PARAM_69", PARAM_69)
+        comando.Parameters.AddWithValue("@PARAM_70", PARAM_70)
+        comando.Parameters.AddWithValue("@PARAM_71", PARAM_71)
+        comando.Parameters.AddWithValue("@PARAM_72", PARAM_72)
+        comando.Parameters.AddWithValue("@PARAM_73", PARAM_73)
+        ' The SQL text is assigned only now, after all values are bound. The parameters stay on
+        ' the command when its text changes, so the insert runs with every @PARAM_n filled. Each
+        ' placeholder in sql needs a parameter of the same name, or the execution fails.
+        comando.CommandText = sql
+        ' The affected-row count is discarded, and nothing here catches an error. A failed insert,
+        ' for example from a wrong column count or a rejected value, reaches the caller as an
+        ' exception, and no row is added.
+        comando.ExecuteNonQuery()
+    End Sub
+
+    ''' <summary>
+    ''' Same steps as Inserisci_73, but with 77 values. The column list must name exactly 77
+    ''' columns, and PARAM_74 to PARAM_77 fill the last four.
+    ''' </summary>
+    Public Sub Inserisci_77(ByVal nometabella As String, ByVal nomeelencocolonne As String, ByVal PARAM_1, ByVal PARAM_2, ByVal PARAM_3, ByVal PARAM_4, ByVal PARAM_5, ByVal PARAM_6, ByVal PARAM_7, ByVal PARAM_8, ByVal PARAM_9, ByVal PARAM_10, ByVal PARAM_11, ByVal PARAM_12, ByVal PARAM_13, ByVal PARAM_14, ByVal PARAM_15, ByVal PARAM_16, ByVal PARAM_17, ByVal PARAM_18, ByVal PARAM_19, ByVal PARAM_20, ByVal PARAM_21, ByVal PARAM_22, ByVal PARAM_23, ByVal PARAM_24, ByVal PARAM_25, ByVal PARAM_26, ByVal PARAM_27, ByVal PARAM_28, ByVal PARAM_29, ByVal PARAM_30, ByVal PARAM_31, ByVal PARAM_32, ByVal PARAM_33, ByVal PARAM_34, ByVal PARAM_35, ByVal PARAM_36, ByVal PARAM_37, ByVal PARAM_38, ByVal PARAM_39, ByVal PARAM_40, ByVal PARAM_41, ByVal PARAM_42, ByVal PARAM_43, ByVal PARAM_44, ByVal PARAM_45, ByVal PARAM_46, ByVal PARAM_47, ByVal PARAM_48, ByVal PARAM_49, ByVal PARAM_50, ByVal PARAM_51, ByVal PARAM_52, ByVal PARAM_53, ByVal PARAM_54, ByVal PARAM_55, ByVal PARAM_56, ByVal PARAM_57, ByVal PARAM_58, ByVal PARAM_59, ByVal PARAM_60, ByVal PARAM_61, ByVal PARAM_62, ByVal PARAM_63, ByVal PARAM_64, ByVal PARAM_65, ByVal PARAM_66, ByVal PARAM_67, ByVal PARAM_68, ByVal PARAM_69, ByVal PARAM_70, ByVal PARAM_71, ByVal PARAM_72, ByVal PARAM_73, ByVal PARAM_74, ByVal PARAM_75, ByVal PARAM_76, ByVal PARAM_77)
+        Dim str As String = "select * from " & nometabella & ""
+
+        comando = New SqlCeCommand(str, connessione)
+        ' As in Inserisci_73, the table and column names go into the text as given. The list must
+        ' hold 77 names, in the order of the values.
+        Dim sql As String = "insert into " & nometabella & " (" & nomeelencocolonne & ") values (@PARAM_1, @PARAM_2, @PARAM_3, @PARAM_4, @PARAM_5, @PARAM_6, @PARAM_7, @PARAM_8, @PARAM_9, @PARAM_10, @PARAM_11, @PARAM_12, @PARAM_13, @PARAM_14, @PARAM_15, @PARAM_16, @PARAM_17, @PARAM_18, @PARAM_19, @PARAM_20, @PARAM_21, @PARAM_22, @PARAM_23, @PARAM_24, @PARAM_25, @PARAM_26, @PARAM_27, @PARAM_28, @PARAM_29, @PARAM_30, @PARAM_31, @PARAM_32, @PARAM_33, @PARAM_34, @PARAM_35, @PARAM_36, @PARAM_37, @PARAM_38, @PARAM_39, @PARAM_40, @PARAM_41, @PARAM_42, @PARAM_43, @PARAM_44, @PARAM_45, @PARAM_46, @PARAM_47, @PARAM_48, @PARAM_49, @PARAM_50, @PARAM_51, @PARAM_52, @PARAM_53, @PARAM_54, @PARAM_55, @PARAM_56, @PARAM_57, @PARAM_58, @PARAM_59, @PARAM_60, @PARAM_61, @PARAM_62, @PARAM_63, @PARAM_64, @PARAM_65, @PARAM_66, @PARAM_67, @PARAM_68, @PARAM_69, @PARAM_70, @PARAM_71, @PARAM_72, @PARAM_73, @PARAM_74, @PARAM_75, @PARAM_76, @PARAM_77)"
+        comando.Parameters.AddWithValue("@PARAM_1", PARAM_1)
+        comando.Parameters.AddWithValue("@PARAM_2", PARAM_2)
+        comando.Parameters.AddWithValue("@PARAM_3", PARAM_3)
+        comando.Parameters.AddWithValue("@PARAM_4", PARAM_4)
+        comando.Parameters.AddWithValue("@PARAM_5", PARAM_5)
+        comando.Parameters.AddWithValue("@PARAM_6", PARAM_6)
+        comando.Parameters.AddWithValue("@PARAM_7", PARAM_7)
+        comando.Parameters.AddWithValue("@PARAM_8", PARAM_8)
+        comando.Parameters.AddWithValue("@PARAM_9", PARAM_9)
+        comando.Parameters.AddWithValue("@PARAM_10", PARAM_10)
+        comando.Parameters.AddWithValue("@PARAM_11", PARAM_11)
+        comando.Parameters.AddWithValue("@PARAM_12", PARAM_12)
+        comando.Parameters.AddWithValue("@PARAM_13", PARAM_13)
+        comando.Parameters.AddWithValue("@PARAM_14", PARAM_14)
+        comando.Parameters.AddWithValue("@PARAM_15", PARAM_15)
+        comando.Parameters.AddWithValue("@PARAM_16", PARAM_16)
+        comando.Parameters.AddWithValue("@PARAM_17", PARAM_17)
+        comando.Parameters.AddWithValue("@PARAM_18", PARAM_18)
+        comando.Parameters.AddWithValue("@PARAM_19", PARAM_19)
+        comando.Parameters.AddWithValue("@PARAM_20", PARAM_20)
+        comando.Parameters.AddWithValue("@PARAM_21", PARAM_21)
+        comando.Parameters.AddWithValue("@PARAM_22", PARAM_22)
+        comando.Parameters.AddWithValue("@PARAM_23", PARAM_23)
+        comando.Parameters.AddWithValue("@PARAM_24", PARAM_24)
+        comando.Parameters.AddWithValue("@PARAM_25", PARAM_25)
+        comando.Parameters.AddWithValue("@PARAM_26", PARAM_26)
+        comando.Parameters.AddWithValue("@PARAM_27", PARAM_27)
+        comando.Parameters.AddWithValue("@PARAM_28", PARAM_28)
+        comando.Parameters.AddWithValue("@PARAM_29", PARAM_29)
+        comando.Parameters.AddWithValue("@PARAM_30", PARAM_30)
+        comando.Parameters.AddWithValue("@PARAM_31", PARAM_31)
+        comando.Parameters.AddWithValue("@PARAM_32", PARAM_32)
+        comando.Parameters.AddWithValue("@PARAM_33", PARAM_33)
+        comando.Parameters.AddWithValue("@PARAM_34", PARAM_34)
+        comando.Parameters.AddWithValue("@PARAM_35", PARAM_35)
+        comando.Parameters.AddWithValue("@PARAM_36", PARAM_36)
+        comando.Parameters.AddWithValue("@PARAM_37", PARAM_37)
+        comando.Parameters.AddWithValue("@PARAM_38", PARAM_38)
+        comando.Parameters.AddWithValue("@PARAM_39", PARAM_39)
+        comando.Parameters.AddWithValue("@PARAM_40", PARAM_40)
+        comando.Parameters.AddWithValue("@PARAM_41", PARAM_41)
+        comando.Parameters.AddWithValue("@PARAM_42", PARAM_42)
+        comando.Parameters.AddWithValue("@PARAM_43", PARAM_43)
+        comando.Parameters.AddWithValue("@PARAM_44", PARAM_44)
+        comando.Parameters.AddWithValue("@PARAM_45", PARAM_45)
+        comando.Parameters.AddWithValue("@PARAM_46", PARAM_46)
+        comando.Parameters.AddWithValue("@PARAM_47", PARAM_47)
+        comando.Parameters.AddWithValue("@PARAM_48", PARAM_48)
+        comando.Parameters.AddWithValue("@PARAM_49", PARAM_49)
+        comando.Parameters.AddWithValue("@PARAM_50", PARAM_50)
+        comando.Parameters.AddWithValue("@PARAM_51", PARAM_51)
+        comando.Parameters.AddWithValue("@PARAM_52", PARAM_52)
+        comando.Parameters.AddWithValue("@PARAM_53", PARAM_53)
+        comando.Parameters.AddWithValue("@PARAM_54", PARAM_54)
+        comando.Parameters.AddWithValue("@PARAM_55", PARAM_55)
+        comando.Parameters.AddWithValue("@PARAM_56", PARAM_56)
+        comando.Parameters.AddWithValue("@PARAM_57", PARAM_57)
+        comando.Parameters.AddWithValue("@PARAM_58", PARAM_58)
+        comando.Parameters.AddWithValue("@PARAM_59", PARAM_59)
+        comando.Parameters.AddWithValue("@PARAM_60", PARAM_60)
+        comando.Parameters.AddWithValue("@PARAM_61", PARAM_61)
+        comando.Parameters.AddWithValue("@PARAM_62", PARAM_62)
+        comando.Parameters.AddWithValue("@PARAM_63", PARAM_63)
+        comando.Parameters.AddWithValue("@PARAM_64", PARAM_64)
+        comando.Parameters.AddWithValue("@PARAM_65", PARAM_65)
+        comando.Parameters.AddWithValue("@PARAM_66", PARAM_66)
+        comando.Parameters.AddWithValue("@PARAM_67", PARAM_67)
+        comando.Parameters.AddWithValue("@PARAM_68", PARAM_68)
+        comando.Parameters.AddWithValue("@PARAM_69", PARAM_69)
+        comando.Parameters.AddWithValue("@PARAM_70", PARAM_70)
+        comando.Parameters.AddWithValue("@PARAM_71", PARAM_71)
+        comando.Parameters.AddWithValue("@PARAM_72", PARAM_72)
+        comando.Parameters.AddWithValue("@PARAM_73", PARAM_73)
+        comando.Parameters.AddWithValue("@PARAM_74", PARAM_74)
+        comando.Parameters.AddWithValue("@PARAM_75", PARAM_75)
+        comando.Parameters.AddWithValue("@PARAM_76", PARAM_76)
+        comando.Parameters.AddWithValue("@PARAM_77", PARAM_77)
+        ' The text is set after binding, as in Inserisci_73. Each of @PARAM_1 to @PARAM_77 needs
+        ' its parameter, or the execution fails.
+        comando.CommandText = sql
+        ' The affected-row count is discarded, and any error reaches the caller as an exception.
+        comando.ExecuteNonQuery()
+    End Sub
+#End Region
+End Class

@@ -1,0 +1,130 @@
+Imports System
+Imports System.Windows.Forms
+Imports System.Data.SqlClient
+Imports System.Data.SqlServerCe
+
+Partial Public Class DATABASE
+    '--- LI DICHIARO GLOBALI PER TUTTE LE SUB E FUNCTION
+
+    ''' <summary>
+    ''' Inserts one row into nometabella. The table name and the column list go into the SQL text
+    ''' exactly as given; only the eighty values are sent as parameters. nomeelencocolonne must list
+    ''' exactly eighty columns, separated by commas, in the order PARAM_1 to PARAM_80: the first
+    ''' name gets PARAM_1, the second gets PARAM_2, and so on. A list of a different length makes
+    ''' the statement fail. A list in another order can put values in the wrong columns without any
+    ''' error.
+    ''' </summary>
+    Public Sub Inserisci_80(ByVal nometabella As String, ByVal nomeelencocolonne As String,
+                            ByVal PARAM_1 As Object, ByVal PARAM_2 As Object, ByVal PARAM_3 As Object, ByVal PARAM_4 As Object, ByVal PARAM_5 As Object, ByVal PARAM_6 As Object, ByVal PARAM_7 As Object, ByVal PARAM_8 As Object, ByVal PARAM_9 As Object, ByVal PARAM_10 As Object,
+                            ByVal PARAM_11 As Object, ByVal PARAM_12 As Object, ByVal PARAM_13 As Object, ByVal PARAM_14 As Object, ByVal PARAM_15 As Object, ByVal PARAM_16 As Object, ByVal PARAM_17 As Object, ByVal PARAM_18 As Object, ByVal PARAM_19 As Object, ByVal PARAM_20 As Object,
+                            ByVal PARAM_21 As Object, ByVal PARAM_22 As Object, ByVal PARAM_23 As Object, ByVal PARAM_24 As Object, ByVal PARAM_25 As Object, ByVal PARAM_26 As Object, ByVal PARAM_27 As Object, ByVal PARAM_28 As Object, ByVal PARAM_29 As Object, ByVal PARAM_30 As Object,
+                            ByVal PARAM_31 As Object, ByVal PARAM_32 As Object, ByVal PARAM_33 As Object, ByVal PARAM_34 As Object, ByVal PARAM_35 As Object, ByVal PARAM_36 As Object, ByVal PARAM_37 As Object, ByVal PARAM_38 As Object, ByVal PARAM_39 As Object, ByVal PARAM_40 As Object,
+                            ByVal PARAM_41 As Object, ByVal PARAM_42 As Object, ByVal PARAM_43 As Object, ByVal PARAM_44 As Object, ByVal PARAM_45 As Object, ByVal PARAM_46 As Object, ByVal PARAM_47 As Object, ByVal PARAM_48 As Object, ByVal PARAM_49 As Object, ByVal PARAM_50 As Object,
+                            ByVal PARAM_51 As Object, ByVal PARAM_52 As Object, ByVal PARAM_53 As Object, ByVal PARAM_54 As Object, ByVal PARAM_55 As Object, ByVal PARAM_56 As Object, ByVal PARAM_57 As Object, ByVal PARAM_58 As Object, ByVal PARAM_59 As Object, ByVal PARAM_60 As Object,
+                            ByVal PARAM_61 As Object, ByVal PARAM_62 As Object, ByVal PARAM_63 As Object, ByVal PARAM_64 As Object, ByVal PARAM_65 As Object, ByVal PARAM_66 As Object, ByVal PARAM_67 As Object, ByVal PARAM_68 As Object, ByVal PARAM_69 As Object, ByVal PARAM_70 As Object,
+                            ByVal PARAM_71 As Object, ByVal PARAM_72 As Object, ByVal PARAM_73 As Object, ByVal PARAM_74 As Object, ByVal PARAM_75 As Object, ByVal PARAM_76 As Object, ByVal PARAM_77 As Object, ByVal PARAM_78 As Object, ByVal PARAM_79 As Object, ByVal PARAM_80 As Object)
+        ' This select text never runs. It is replaced by the insert statement before
+        ' ExecuteNonQuery, so the table is not read here.
+        Dim comando1 As String = "select * from " & nometabella & ""
+        ' The command uses the shared connessione, which this sub neither opens nor closes. It
+        ' must already be open, otherwise ExecuteNonQuery throws. Every call puts a new command in
+        ' comando, so afterwards the field holds this insert and its eighty parameters.
+        comando = New SqlCeCommand(comando1, connessione)
+        Dim stringa As String = "insert into " & nometabella & " (" & nomeelencocolonne & ") values (" _
+                & "@PARAM_1, @PARAM_2, @PARAM_3, @PARAM_4, @PARAM_5, @PARAM_6, @PARAM_7, @PARAM_8, @PARAM_9, @PARAM_10, @PARAM_11, @PARAM_12, @PARAM_13, @PARAM_14, @PARAM_15, @PARAM_16, @PARAM_17, @PARAM_18, @PARAM_19, @PARAM_20, " _
+                & "@PARAM_21, @PARAM_22, @PARAM_23, @PARAM_24, @PARAM_25, @PARAM_26, @PARAM_27, @PARAM_28, @PARAM_29, @PARAM_30, @PARAM_31, @PARAM_32, @PARAM_33, @PARAM_34, @PARAM_35, @PARAM_36, @PARAM_37, @PARAM_38, @PARAM_39, @PARAM_40, " _
+                & "@PARAM_41, @PARAM_42, @PARAM_43, @PARAM_44, @PARAM_45, @PARAM_46, @PARAM_47, @PARAM_48, @PARAM_49, @PARAM_50, @PARAM_51, @PARAM_52, @PARAM_53, @PARAM_54, @PARAM_55, @PARAM_56, @PARAM_57, @PARAM_58, @PARAM_59, @PARAM_60, " _
+                & "@PARAM_61, @PARAM_62, @PARAM_63, @PARAM_64, @PARAM_65, @PARAM_66, @PARAM_67, @PARAM_68, @PARAM_69, @PARAM_70, @PARAM_71, @PARAM_72, @PARAM_73, @PARAM_74, @PARAM_75, @PARAM_76, @PARAM_77, @PARAM_78, @PARAM_79, @PARAM_80)"
+        ' AddWithValue takes each parameter's type from the runtime type of the value passed. Each
+        ' value must therefore be convertible to the type of the column it lines up with.
+        comando.Parameters.AddWithValue("@PARAM_1", PARAM_1)
+        comando.Parameters.AddWithValue("@PARAM_2", PARAM_2)
+        comando.Parameters.AddWithValue("@PARAM_3", PARAM_3)
+        comando.Parameters.AddWithValue("@PARAM_4", PARAM_4)
+        comando.Parameters.AddWithValue("@PARAM_5", PARAM_5)
+        comando.Parameters.AddWithValue("@PARAM_6", PARAM_6)
+        comando.Parameters.AddWithValue("@PARAM_7", PARAM_7)
+        comando.Parameters.AddWithValue("@PARAM_8", PARAM_8)
+        comando.Parameters.AddWithValue("@PARAM_9", PARAM_9)
+        comando.Parameters.AddWithValue("@PARAM_10", PARAM_10)
+        comando.Parameters.AddWithValue("@PARAM_11", PARAM_11)
+        comando.Parameters.AddWithValue("@PARAM_12", PARAM_12)
+        comando.Parameters.AddWithValue("@PARAM_13", PARAM_13)
+        comando.Parameters.AddWithValue("@PARAM_14", PARAM_14)
+        comando.Parameters.AddWithValue("@PARAM_15", PARAM_15)
+        comando.Parameters.AddWithValue("@PARAM_16", PARAM_16)
+        comando.Parameters.AddWithValue("@PARAM_17", PARAM_17)
+        comando.Parameters.AddWithValue("@PARAM_18", PARAM_18)
+        comando.Parameters.AddWithValue("@PARAM_19", PARAM_19)
+        comando.Parameters.AddWithValue("@PARAM_20", PARAM_20)
+        comando.Parameters.AddWithValue("@PARAM_21", PARAM_21)
+        comando.Parameters.AddWithValue("@PARAM_22", PARAM_22)
+        comando.Parameters.AddWithValue("@PARAM_23", PARAM_23)
+        comando.Parameters.AddWithValue("@PARAM_24", PARAM_24)
+        comando.Parameters.AddWithValue("@PARAM_25", PARAM_25)
+        comando.Parameters.AddWithValue("@PARAM_26", PARAM_26)
+        comando.Parameters.AddWithValue("@PARAM_27", PARAM_27)
+        comando.Parameters.AddWithValue("@PARAM_28", PARAM_28)
+        comando.Parameters.AddWithValue("@PARAM_29", PARAM_29)
+        comando.Parameters.AddWithValue("@PARAM_30", PARAM_30)
+        comando.Parameters.AddWithValue("@PARAM_31", PARAM_31)
+        comando.Parameters.AddWithValue("@PARAM_32", PARAM_32)
+        comando.Parameters.AddWithValue("@PARAM_33", PARAM_33)
+        comando.Parameters.AddWithValue("@PARAM_34", PARAM_34)
+        comando.Parameters.AddWithValue("@PARAM_35", PARAM_35)
+        comando.Parameters.AddWithValue("@PARAM_36", PARAM_36)
+        comando.Parameters.AddWithValue("@PARAM_37", PARAM_37)
+        comando.Parameters.AddWithValue("@PARAM_38", PARAM_38)
+        comando.Parameters.AddWithValue("@PARAM_39", PARAM_39)
+        comando.Parameters.AddWithValue("@PARAM_40", PARAM_40)
+        comando.Parameters.AddWithValue("@PARAM_41", PARAM_41)
+        comando.Parameters.AddWithValue("@PARAM_42", PARAM_42)
+        comando.Parameters.AddWithValue("@PARAM_43", PARAM_43)
+        comando.Parameters.AddWithValue("@PARAM_44", PARAM_44)
+        comando.Parameters.AddWithValue("@PARAM_45", PARAM_45)
+        comando.Parameters.AddWithValue("@PARAM_46", PARAM_46)
+        comando.Parameters.AddWithValue("@PARAM_47", PARAM_47)
+        comando.Parameters.AddWithValue("@PARAM_48", PARAM_48)
+        comando.Parameters.AddWithValue("@PARAM_49", PARAM_49)
+        comando.Parameters.AddWithValue("@PARAM_50", PARAM_50)
+        comando.Parameters.AddWithValue("@PARAM_51", PARAM_51)
+        comando.Parameters.AddWithValue("@PARAM_52", PARAM_52)
+        comando.Parameters.AddWithValue("@PARAM_53", PARAM_53)
+        comando.Parameters.AddWithValue("@PARAM_54", PARAM_54)
+        comando.Parameters.AddWithValue("@PARAM_55", PARAM_55)
+        comando.Parameters.AddWithValue("@PARAM_56", PARAM_56)
+        comando.Parameters.AddWithValue("@PARAM_57", PARAM_57)
+        comando.Parameters.AddWithValue("@PARAM_58", PARAM_58)
+        comando.Parameters.AddWithValue("@PARAM_59", PARAM_59)
+        comando.Parameters.AddWithValue("@PARAM_60", PARAM_60)
+        comando.Parameters.AddWithValue("@PARAM_61", PARAM_61)
+        comando.Parameters.AddWithValue("@PARAM_62", PARAM_62)
+        comando.Parameters.AddWithValue("@PARAM_63", PARAM_63)
+        comando.Parameters.AddWithValue("@PARAM_64", PARAM_64)
+        comando.Parameters.AddWithValue("@PARAM_65", PARAM_65)
+        comando.Parameters.AddWithValue("@PARAM_66", PARAM_66)
+        comando.Parameters.AddWithValue("@PARAM_67", PARAM_67)
+        comando.Parameters.AddWithValue("@PARAM_68", PARAM_68)
+        comando.Parameters.AddWithValue("@PARAM_69", PARAM_69)
+        comando.Parameters.AddWithValue("@PARAM_70", PARAM_70)
+        comando.Parameters.AddWithValue("@PARAM_71", PARAM_71)
+        comando.Parameters.AddWithValue("@PARAM_72", PARAM_72)
+        comando.Parameters.AddWithValue("@PARAM_73", PARAM_73)
+        comando.Parameters.AddWithValue("@PARAM_74", PARAM_74)
+        comando.Parameters.AddWithValue("@PARAM_75", PARAM_75)
+        comando.Parameters.AddWithValue("@PARAM_76", PARAM_76)
+        comando.Parameters.AddWithValue("@PARAM_77", PARAM_77)
+        comando.Parameters.AddWithValue("@PARAM_78", PARAM_78)
+        comando.Parameters.AddWithValue("@PARAM_79", PARAM_79)
+        comando.Parameters.AddWithValue("@PARAM_80", PARAM_80)
+        ' The parameters were added while the command still held the select text. They bind by
+        ' name when the command runs, so setting CommandText last is enough. Changing CommandText
+        ' does not clear Parameters.
+        comando.CommandText = stringa
+        ' Nothing is caught here, so any database error reaches the caller as an exception. The
+        ' affected-row count that ExecuteNonQuery returns is not used.
+        comando.ExecuteNonQuery()
+    End Sub
+
+
+End Class

@@ -1,0 +1,174 @@
+Imports System.Data.SqlServerCe
+
+Partial Public Class DATABASE
+
+#Region "INSERISCI_135"
+    ''' <summary>
+    ''' Adds one row to nometabella. nomeelencocolonne is a comma-separated list of exactly 135
+    ''' column names. The value in PARAM_n lands in the n-th column of that list, so the list and
+    ''' the arguments must line up. For example, with "A, B, ..." PARAM_1 goes to A and PARAM_2 to
+    ''' B. A list with more or fewer than 135 names makes the insert fail. The parameters carry no
+    ''' declared type, so any value can be passed.
+    ''' </summary>
+    Public Sub Inserisci_135(ByVal nometabella As String, ByVal nomeelencocolonne As String, ByVal PARAM_1, ByVal PARAM_2, ByVal PARAM_3, ByVal PARAM_4, ByVal PARAM_5, ByVal PARAM_6, ByVal PARAM_7, ByVal PARAM_8, ByVal PARAM_9, ByVal PARAM_10, ByVal PARAM_11, ByVal PARAM_12, ByVal PARAM_13, ByVal PARAM_14, ByVal PARAM_15, ByVal PARAM_16, ByVal PARAM_17, ByVal PARAM_18, ByVal PARAM_19, ByVal PARAM_20, ByVal PARAM_21, ByVal PARAM_22, ByVal PARAM_23, ByVal PARAM_24, ByVal PARAM_25, ByVal PARAM_26, ByVal PARAM_27, ByVal PARAM_28, ByVal PARAM_29, ByVal PARAM_30, ByVal PARAM_31, ByVal PARAM_32, ByVal PARAM_33, ByVal PARAM_34, ByVal PARAM_35, ByVal PARAM_36, ByVal PARAM_37, ByVal PARAM_38, ByVal PARAM_39, ByVal PARAM_40, ByVal PARAM_41, ByVal PARAM_42, ByVal PARAM_43, ByVal PARAM_44, ByVal PARAM_45, ByVal PARAM_46, ByVal PARAM_47, ByVal PARAM_48, ByVal PARAM_49, ByVal PARAM_50, ByVal PARAM_51, ByVal PARAM_52, ByVal PARAM_53, ByVal PARAM_54, ByVal PARAM_55, ByVal PARAM_56, ByVal PARAM_57, ByVal PARAM_58, ByVal PARAM_59, ByVal PARAM_60, ByVal PARAM_61, ByVal PARAM_62, ByVal PARAM_63, ByVal PARAM_64, ByVal PARAM_65, ByVal PARAM_66, ByVal PARAM_67, ByVal PARAM_68, ByVal PARAM_69, ByVal PARAM_70, ByVal PARAM_71, ByVal PARAM_72, ByVal PARAM_73, ByVal PARAM_74, ByVal PARAM_75, ByVal PARAM_76, ByVal PARAM_77, ByVal PARAM_78, ByVal PARAM_79, ByVal PARAM_80, ByVal PARAM_81, ByVal PARAM_82, ByVal PARAM_83, ByVal PARAM_84, ByVal PARAM_85, ByVal PARAM_86, ByVal PARAM_87, ByVal PARAM_88, ByVal PARAM_89, ByVal PARAM_90, ByVal PARAM_91, ByVal PARAM_92, ByVal PARAM_93, ByVal PARAM_94, ByVal PARAM_95, ByVal PARAM_96, ByVal PARAM_97, ByVal PARAM_98, ByVal PARAM_99, ByVal PARAM_100, ByVal PARAM_101, ByVal PARAM_102, ByVal PARAM_103, ByVal PARAM_104, ByVal PARAM_105, ByVal PARAM_106, ByVal PARAM_107, ByVal PARAM_108, ByVal PARAM_109, ByVal PARAM_110, ByVal PARAM_111, ByVal PARAM_112, ByVal PARAM_113, ByVal PARAM_114, ByVal PARAM_115, ByVal PARAM_116, ByVal PARAM_117, ByVal PARAM_118, ByVal PARAM_119, ByVal PARAM_120, ByVal PARAM_121, ByVal PARAM_122, ByVal PARAM_123, ByVal PARAM_124, ByVal PARAM_125, ByVal PARAM_126, ByVal PARAM_127, ByVal PARAM_128, ByVal PARAM_129, ByVal PARAM_130, ByVal PARAM_131, ByVal PARAM_132, ByVal PARAM_133, ByVal PARAM_134, ByVal PARAM_135)
+        Dim strCodice As String = "select * from " & nometabella & ""
+        ' A new command is built on every call, so parameters from an earlier call never pile up.
+        ' Adding @PARAM_1 a second time to the same collection would give duplicate names.
+        comando = New SqlCeCommand(strCodice, connessione)
+        Dim sql_comando As String
+        ' The table and column names are joined into the statement text because identifiers cannot
+        ' be bound as parameters. Only the 135 values travel as parameters. Every @PARAM_n named
+        ' here needs a parameter added below with exactly the same name.
+        sql_comando = "insert into " & nometabella & " (" & nomeelencocolonne & ") values (@PARAM_1, @PARAM_2, @PARAM_3, @PARAM_4, @PARAM_5, @PARAM_6, @PARAM_7, @PARAM_8, @PARAM_9, @PARAM_10, @PARAM_11, @PARAM_12, @PARAM_13, @PARAM_14, @PARAM_15, @PARAM_16, @PARAM_17, @PARAM_18, @PARAM_19, @PARAM_20, @PARAM_21, @PARAM_22, @PARAM_23, @PARAM_24, @PARAM_25, @PARAM_26, @PARAM_27, @PARAM_28, @PARAM_29, @PARAM_30, @PARAM_31, @PARAM_32, @PARAM_33, @PARAM_34, @PARAM_35, @PARAM_36, @PARAM_37, @PARAM_38, @PARAM_39, @PARAM_40, @PARAM_41, @PARAM_42, @PARAM_43, @PARAM_44, @PARAM_45, @PARAM_46, @PARAM_47, @PARAM_48, @PARAM_49, @PARAM_50, @PARAM_51, @PARAM_52, @PARAM_53, @PARAM_54, @PARAM_55, @PARAM_56, @PARAM_57, @PARAM_58, @PARAM_59, @PARAM_60, @PARAM_61, @PARAM_62, @PARAM_63, @PARAM_64, @PARAM_65, @PARAM_66, @PARAM_67, @PARAM_68, @PARAM_69, @PARAM_70, @PARAM_71, @PARAM_72, @PARAM_73, @PARAM_74, @PARAM_75, @PARAM_76, @PARAM_77, @PARAM_78, @PARAM_79, @PARAM_80, @PARAM_81, @PARAM_82, @PARAM_83, @PARAM_84, @PARAM_85, @PARAM_86, @PARAM_87, @PARAM_88, @PARAM_89, @PARAM_90, @PARAM_91, @PARAM_92, @PARAM_93, @PARAM_94, @PARAM_95, @PARAM_96, @PARAM_97, @PARAM_98, @PARAM_99, @PARAM_100, @PARAM_101, @PARAM_102, @PARAM_103, @PARAM_104, @PARAM_105, @PARAM_106, @PARAM_107, @PARAM_108, @PARAM_109, @PARAM_110, @PARAM_111, @PARAM_112, @PARAM_113, @PARAM_114, @PARAM_115, @PARAM_116, @PARAM_117, @PARAM_118, @PARAM_119, @PARAM_120, @PARAM_121, @PARAM_122, @PARAM_123, @PARAM_124, @PARAM_125, @PARAM_126, @PARAM_127, @PARAM_128, @PARAM_129, @PARAM_130, @PARAM_131, @PARAM_132, @PARAM_133, @PARAM_134, @PARAM_135)"
+        ' AddWithValue picks the parameter type from the runtime .NET type of the value. For
+        ' example, an Integer becomes an int parameter and a String an nvarchar parameter. The
+        ' engine then converts it to the column type. A value that cannot be converted makes
+        ' ExecuteNonQuery throw.
+        comando.Parameters.AddWithValue("@PARAM_1", PARAM_1)
+        comando.Parameters.AddWithValue("@PARAM_2", PARAM_2)
+        comando.Parameters.AddWithValue("@PARAM_3", PARAM_3)
+        comando.Parameters.AddWithValue("@PARAM_4", PARAM_4)
+        comando.Parameters.AddWithValue("@PARAM_5", PARAM_5)
+        comando.Parameters.AddWithValue("@PARAM_6", PARAM_6)
+        comando.Parameters.AddWithValue("@PARAM_7", PARAM_7)
+        comando.Parameters.AddWithValue("@PARAM_8", PARAM_8)
+        comando.Parameters.AddWithValue("@PARAM_9", PARAM_9)
+        comando.Parameters.AddWithValue("@PARAM_10", PARAM_10)
+        comando.Parameters.AddWithValue("@PARAM_11", PARAM_11)
+        comando.Parameters.AddWithValue("@PARAM_12", PARAM_12)
+        comando.Parameters.AddWithValue("@PARAM_13", PARAM_13)
+        comando.Parameters.AddWithValue("@PARAM_14", PARAM_14)
+        comando.Parameters.AddWithValue("@PARAM_15", PARAM_15)
+        comando.Parameters.AddWithValue("@PARAM_16", PARAM_16)
+        comando.Parameters.AddWithValue("@PARAM_17", PARAM_17)
+        comando.Parameters.AddWithValue("@PARAM_18", PARAM_18)
+        comando.Parameters.AddWithValue("@PARAM_19", PARAM_19)
+        comando.Parameters.AddWithValue("@PARAM_20", PARAM_20)
+        comando.Parameters.AddWithValue("@PARAM_21", PARAM_21)
+        comando.Parameters.AddWithValue("@PARAM_22", PARAM_22)
+        comando.Parameters.AddWithValue("@PARAM_23", PARAM_23)
+        comando.Parameters.AddWithValue("@PARAM_24", PARAM_24)
+        comando.Parameters.AddWithValue("@PARAM_25", PARAM_25)
+        comando.Parameters.AddWithValue("@PARAM_26", PARAM_26)
+        comando.Parameters.AddWithValue("@PARAM_27", PARAM_27)
+        comando.Parameters.AddWithValue("@PARAM_28", PARAM_28)
+        comando.Parameters.AddWithValue("@PARAM_29", PARAM_29)
+        comando.Parameters.AddWithValue("@PARAM_30", PARAM_30)
+        comando.Parameters.AddWithValue("@PARAM_31", PARAM_31)
+        comando.Parameters.AddWithValue("@PARAM_32", PARAM_32)
+        comando.Parameters.AddWithValue("@PARAM_33", PARAM_33)
+        comando.Parameters.AddWithValue("@PARAM_34", PARAM_34)
+        comando.Parameters.AddWithValue("@PARAM_35", PARAM_35)
+        comando.Parameters.AddWithValue("@PARAM_36", PARAM_36)
+        comando.Parameters.AddWithValue("@PARAM_37", PARAM_37)
+        comando.Parameters.AddWithValue("@PARAM_38", PARAM_38)
+        comando.Parameters.AddWithValue("@PARAM_39", PARAM_39)
+        comando.Parameters.AddWithValue("@PARAM_40", PARAM_40)
+        comando.Parameters.AddWithValue("@PARAM_41", PARAM_41)
+        comando.Parameters.AddWithValue("@PARAM_42", PARAM_42)
+        comando.Parameters.AddWithValue("@PARAM_43", PARAM_43)
+        comando.Parameters.AddWithValue("@PARAM_44", PARAM_44)
+        comando.Parameters.AddWithValue("@PARAM_45", PARAM_45)
+        comando.Parameters.AddWithValue("@PARAM_46", PARAM_46)
+        comando.Parameters.AddWithValue("@PARAM_47", PARAM_47)
+        comando.Parameters.AddWithValue("@PARAM_48", PARAM_48)
+        comando.Parameters.AddWithValue("@PARAM_49", PARAM_49)
+        comando.Parameters.AddWithValue("@PARAM_50", PARAM_50)
+        comando.Parameters.AddWithValue("@PARAM_51", PARAM_51)
+        comando.Parameters.AddWithValue("@PARAM_52", PARAM_52)
+        comando.Parameters.AddWithValue("@PARAM_53", PARAM_53)
+        comando.Parameters.AddWithValue("@PARAM_54", PARAM_54)
+        comando.Parameters.AddWithValue("@PARAM_55", PARAM_55)
+        comando.Parameters.AddWithValue("@PARAM_56", PARAM_56)
+        comando.Parameters.AddWithValue("@PARAM_57", PARAM_57)
+        comando.Parameters.AddWithValue("@PARAM_58", PARAM_58)
+        comando.Parameters.AddWithValue("@PARAM_59", PARAM_59)
+        comando.Parameters.AddWithValue("@PARAM_60", PARAM_60)
+        comando.Parameters.AddWithValue("@PARAM_61", PARAM_61)
+        comando.Parameters.AddWithValue("@PARAM_62", PARAM_62)
+        comando.Parameters.AddWithValue("@PARAM_63", PARAM_63)
+        comando.Parameters.AddWithValue("@PARAM_64", PARAM_64)
+        comando.Parameters.AddWithValue("@PARAM_65", PARAM_65)
+        comando.Parameters.AddWithValue("@PARAM_66", PARAM_66)
+        comando.Parameters.AddWithValue("@PARAM_67", PARAM_67)
+        comando.Parameters.AddWithValue("@PARAM_68", PARAM_68)
+        comando.Parameters.AddWithValue("@PARAM_69", PARAM_69)
+        comando.Parameters.AddWithValue("@PARAM_70", PARAM_70)
+        comando.Parameters.AddWithValue("@PARAM_71", PARAM_71)
+        comando.Parameters.AddWithValue("@PARAM_72", PARAM_72)
+        comando.Parameters.AddWithValue("@PARAM_73", PARAM_73)
+        comando.Parameters.AddWithValue("@PARAM_74", PARAM_74)
+        comando.Parameters.AddWithValue("@PARAM_75", PARAM_75)
+        comando.Parameters.AddWithValue("@PARAM_76", PARAM_76)
+        comando.Parameters.AddWithValue("@PARAM_77", PARAM_77)
+        comando.Parameters.AddWithValue("@PARAM_78", PARAM_78)
+        comando.Parameters.AddWithValue("@PARAM_79", PARAM_79)
+        comando.Parameters.AddWithValue("@PARAM_80", PARAM_80)
+        comando.Parameters.AddWithValue("@PARAM_81", PARAM_81)
+        comando.Parameters.AddWithValue("@PARAM_82", PARAM_82)
+        comando.Parameters.AddWithValue("@PARAM_83", PARAM_83)
+        comando.Parameters.AddWithValue("@PARAM_84", PARAM_84)
+        comando.Parameters.AddWithValue("@PARAM_85", PARAM_85)
+        comando.Parameters.AddWithValue("@PARAM_86", PARAM_86)
+        comando.Parameters.AddWithValue("@PARAM_87", PARAM_87)
+        comando.Parameters.AddWithValue("@PARAM_88", PARAM_88)
+        comando.Parameters.AddWithValue("@PARAM_89", PARAM_89)
+        comando.Parameters.AddWithValue("@PARAM_90", PARAM_90)
+        comando.Parameters.AddWithValue("@PARAM_91", PARAM_91)
+        comando.Parameters.AddWithValue("@PARAM_92", PARAM_92)
+        comando.Parameters.AddWithValue("@PARAM_93", PARAM_93)
+        comando.Parameters.AddWithValue("@PARAM_94", PARAM_94)
+        comando.Parameters.AddWithValue("@PARAM_95", PARAM_95)
+        comando.Parameters.AddWithValue("@PARAM_96", PARAM_96)
+        comando.Parameters.AddWithValue("@PARAM_97", PARAM_97)
+        comando.Parameters.AddWithValue("@PARAM_98", PARAM_98)
+        comando.Parameters.AddWithValue("@PARAM_99", PARAM_99)
+        comando.Parameters.AddWithValue("@PARAM_100", PARAM_100)
+        comando.Parameters.AddWithValue("@PARAM_101", PARAM_101)
+        comando.Parameters.AddWithValue("@PARAM_102", PARAM_102)
+        comando.Parameters.AddWithValue("@PARAM_103", PARAM_103)
+        comando.Parameters.AddWithValue("@PARAM_104", PARAM_104)
+        comando.Parameters.AddWithValue("@PARAM_105", PARAM_105)
+        comando.Parameters.AddWithValue("@PARAM_106", PARAM_106)
+        comando.Parameters.AddWithValue("@PARAM_107", PARAM_107)
+        comando.Parameters.AddWithValue("@PARAM_108", PARAM_108)
+        comando.Parameters.AddWithValue("@PARAM_109", PARAM_109)
+        comando.Parameters.AddWithValue("@PARAM_110", PARAM_110)
+        comando.Parameters.AddWithValue("@PARAM_111", PARAM_111)
+        comando.Parameters.AddWithValue("@PARAM_112", PARAM_112)
+        comando.Parameters.AddWithValue("@PARAM_113", PARAM_113)
+        comando.Parameters.AddWithValue("@PARAM_114", PARAM_114)
+        comando.Parameters.AddWithValue("@PARAM_115", PARAM_115)
+        comando.Parameters.AddWithValue("@PARAM_116", PARAM_116)
+        comando.Parameters.AddWithValue("@PARAM_117", PARAM_117)
+        comando.Parameters.AddWithValue("@PARAM_118", PARAM_118)
+        comando.Parameters.AddWithValue("@PARAM_119", PARAM_119)
+        comando.Parameters.AddWithValue("@PARAM_120", PARAM_120)
+        comando.Parameters.AddWithValue("@PARAM_121", PARAM_121)
+        comando.Parameters.AddWithValue("@PARAM_122", PARAM_122)
+        comando.Parameters.AddWithValue("@PARAM_123", PARAM_123)
+        comando.Parameters.AddWithValue("@PARAM_124", PARAM_124)
+        comando.Parameters.AddWithValue("@PARAM_125", PARAM_125)
+        comando.Parameters.AddWithValue("@PARAM_126", PARAM_126)
+        comando.Parameters.AddWithValue("@PARAM_127", PARAM_127)
+        comando.Parameters.AddWithValue("@PARAM_128", PARAM_128)
+        comando.Parameters.AddWithValue("@PARAM_129", PARAM_129)
+        comando.Parameters.AddWithValue("@PARAM_130", PARAM_130)
+        comando.Parameters.AddWithValue("@PARAM_131", PARAM_131)
+        comando.Parameters.AddWithValue("@PARAM_132", PARAM_132)
+        comando.Parameters.AddWithValue("@PARAM_133", PARAM_133)
+        comando.Parameters.AddWithValue("@PARAM_134", PARAM_134)
+        comando.Parameters.AddWithValue("@PARAM_135", PARAM_135)
+        ' The statement text is set only after the parameters are added. This works because the
+        ' parameter collection does not depend on the text. The text only has to be in place
+        ' before the command is executed.
+        comando.CommandText = sql_comando
+        ' Runs the single insert. The returned count of affected rows is not used. Any error from
+        ' the engine, such as a missing table or column, a constraint violation or a failed
+        ' conversion, is not caught here and reaches the caller. No transaction is opened here, so
+        ' the row is either inserted whole or not at all, independently of any other call.
+        comando.ExecuteNonQuery()
+    End Sub
+#End Region
+
+End Class
