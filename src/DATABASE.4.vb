@@ -106,7 +106,7 @@ Partial Public Class DATABASE
         End Try
         Return risultato
     End Function
-    Public Function controllo_nome_gia_presente(ByVal nomecolonna As String, ByVal nometabella As String, ByVal nomecolonna_where As String, ByVal nomecolonna_uguaglianza) As String
+    Public Function controllo_nome_gia_presente(ByVal nomecolonna As String, ByVal nometabella As String, ByVal nomecolonna_where As String, ByVal nomecolonna_uguaglianza As Object) As String
         Try
 
             comando = New SqlCeCommand("select " + nomecolonna + " FROM " + nometabella + " where " + nomecolonna_where + " = @valore", connessione)

@@ -6,8 +6,8 @@ Partial Public Class DATABASE
 
 
     Function gestione_andamento_per_date_con_where_AND(ByVal _nome_colonnaDATA As String, _
-                                                       ByVal _Valore_data_DA, _
-                                                       ByVal _Valore_data_A, _
+                                                       ByVal _Valore_data_DA As Object, _
+                                                       ByVal _Valore_data_A As Object, _
                                                        ByVal nome_elenco_colonne As String, _
                                                        ByVal nometabella As String, _
                                                        ByVal nomecolonna_con_where As String, ByVal colonna_uguaglianza_where As String, _
@@ -85,8 +85,8 @@ Partial Public Class DATABASE
 
 
     Function gestione_andamento_per_date_con_where5(ByVal _nome_colonnaDATA As String,
-                                           ByVal _Valore_data_DA,
-                                           ByVal _Valore_data_A,
+                                           ByVal _Valore_data_DA As Object,
+                                           ByVal _Valore_data_A As Object,
                                            ByVal nome_elenco_colonne As String,
                                            ByVal nometabella As String,
                                            ByVal nomecolonna_con_where As String, ByVal colonna_uguaglianza_where As String,
@@ -141,8 +141,8 @@ Partial Public Class DATABASE
 
 
     Function gestione_andamento_per_date_con_where_UNION(ByVal _nome_colonnaDATA As String,
-                                           ByVal _Valore_data_DA,
-                                           ByVal _Valore_data_A,
+                                           ByVal _Valore_data_DA As Object,
+                                           ByVal _Valore_data_A As Object,
                                            ByVal nome_elenco_colonne As String,
                                            ByVal nometabella As String,
                                            ByVal nomecolonna_con_where As String, ByVal colonna_uguaglianza_where As String,

@@ -45,6 +45,7 @@ Partial Public Class DATABASE
     Private stato_analisi As analisi
     Private stato_stato As Stato
     Private stato_periodo As Periodo
+    Public DESIGN As Boolean
 
     Public Sub New(ByVal _nome_database As String)
 

@@ -1,0 +1,69 @@
+Public Class JobsTests
+    Private Const Clienti As String = "create table clienti (ID int, nome nvarchar(50), citta nvarchar(50))"
+
+    <Fact>
+    Sub J1_apre_il_database()
+        Dim cartella As String = NuovaCartella()
+        Dim spedito As String = "spedito_" & Guid.NewGuid().ToString("N") & ".sdf"
+        Dim connessione As New SqlCeConnection("Data Source=" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, spedito))
+        connessione.Open()
+        Call New SqlCeCommand(Clienti, connessione).ExecuteNonQuery()
+        connessione.Close()
+
+        Dim db As New Database.DATABASE(spedito)
+        File.Delete(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, spedito))
+        Dim base As String = cartella & "\SydeTor\KSAzienda"
+        Assert.Equal({base, base, base}, File.ReadAllLines(Path.Combine(cartella, "dicios.dll")))
+        Assert.True(Directory.Exists(Path.Combine(cartella, "SydeTor", "KSAzienda", "ARCHIVIO")))
+        Dim oggi As String = Date.Now.Day & "_" & Date.Now.Month & "_" & Date.Now.Year
+        Assert.True(File.Exists(Path.Combine(cartella, "SydeTor", "KSAzienda", "Sicurezza", oggi & spedito)))
+        Assert.True(Directory.Exists(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "KSFattura")))
+
+        db.connetti()
+        Assert.Equal(ConnectionState.Open, db.connessione.State)
+        Assert.Equal(0, db.selezione("nome", "clienti").Tables("clienti").Rows.Count)
+        db.disconnetti()
+        Assert.Equal(ConnectionState.Closed, db.connessione.State)
+    End Sub
+
+    <Fact>
+    Sub J2_aggiunge_una_riga()
+        Dim db = NuovoDatabase(Clienti)
+        db.Inserisci_3("clienti", "ID, nome, citta", 1, "Rossi", "Roma")
+        Dim riga = db.selezione("ID, nome, citta", "clienti").Tables("clienti").Rows(0)
+        Assert.Equal({"1", "Rossi", "Roma"}, riga.ItemArray.Select(Function(v) CStr(v)).ToArray())
+    End Sub
+
+    <Fact>
+    Sub J3_modifica_solo_la_riga_scelta()
+        Dim db = NuovoDatabase(Clienti)
+        db.Inserisci_3("clienti", "ID, nome, citta", 1, "Rossi", "Roma")
+        db.Inserisci_3("clienti", "ID, nome, citta", 2, "Bianchi", "Milano")
+        db.modifica_2("clienti", "nome", "Verdi", "citta", "Napoli", "ID", 2)
+        Dim dati = db.selezione_orderby("nome, citta", "clienti")
+        Assert.Equal("Rossi,Verdi", Righe(dati, "clienti", "nome"))
+        Assert.Equal("Roma,Napoli", Righe(dati, "clienti", "citta"))
+    End Sub
+
+    <Fact>
+    Sub J4_elimina_solo_le_righe_scelte()
+        Dim db = NuovoDatabase(Clienti)
+        db.Inserisci_3("clienti", "ID, nome, citta", 1, "Rossi", "Roma")
+        db.Inserisci_3("clienti", "ID, nome, citta", 2, "Bianchi", "Milano")
+        db.elimina_1("clienti", "ID", 1)
+        Assert.Equal("Bianchi", Righe(db.selezione("nome", "clienti"), "clienti", "nome"))
+    End Sub
+
+    <Fact>
+    Sub J5_legge_le_righe_in_un_DataSet()
+        Dim db = NuovoDatabase(Clienti)
+        db.Inserisci_3("clienti", "ID, nome, citta", 1, "Rossi", "Roma")
+        db.Inserisci_3("clienti", "ID, nome, citta", 2, "Bianchi", "Milano")
+        db.Inserisci_3("clienti", "ID, nome, citta", 3, "Verdi", "Roma")
+        Assert.Equal("Rossi,Verdi", Righe(db.selezione_con_where("nome", "clienti", "citta", "Roma"), "clienti", "nome"))
+        Dim conSpunta = db.selezione_con_where_LIKE_CONTIENE("nome", "clienti", "citta = 'Milano'", True).Tables("clienti")
+        Assert.Equal(" ", conSpunta.Columns(0).ColumnName)
+        Assert.Equal(GetType(Boolean), conSpunta.Columns(0).DataType)
+        Assert.Equal("Bianchi", conSpunta.Rows(0)("nome"))
+    End Sub
+End Class

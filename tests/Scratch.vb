@@ -1,0 +1,28 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' A DATABASE on a scratch folder, as the calling program builds it, with one table of its own.
+Module Scratch
+    Function NuovaCartella() As String
+        Dim cartella As String = Path.Combine(Path.GetTempPath(), "dbtest_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(cartella)
+        Environment.SetEnvironmentVariable("ALLUSERSPROFILE", cartella)
+        Environment.SetEnvironmentVariable("APPDATA", cartella)
+        Return cartella
+    End Function
+
+    Function NuovoDatabase(ByVal creaTabella As String) As Database.DATABASE
+        NuovaCartella()
+        Dim db As New Database.DATABASE("prova.sdf")
+        db.connetti()
+        Esegui(db, creaTabella)
+        Return db
+    End Function
+
+    Sub Esegui(ByVal db As Database.DATABASE, ByVal sql As String)
+        Call New SqlCeCommand(sql, db.connessione).ExecuteNonQuery()
+    End Sub
+
+    Function Righe(ByVal dati As DataSet, ByVal tabella As String, ByVal colonna As String) As String
+        Return String.Join(",", dati.Tables(tabella).Rows.Cast(Of DataRow).Select(Function(r) Convert.ToString(r(colonna))))
+    End Function
+End Module
