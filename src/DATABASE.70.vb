@@ -58,7 +58,7 @@ Partial Public Class DATABASE
             End If
             MioDataAdapter = New SqlCeDataAdapter(comando)
             MioDataSet = New DataSet
-            MioDataAdapter.Fill(MioDataSet, "fatture")
+            MioDataAdapter.Fill(MioDataSet, nometabella)
             ' Inserts a Boolean column named with a single space at position 0, so every fetched
             ' column's ordinal moves up by one.
             MioDataSet.Tables(nometabella).Columns.Add(" ", GetType(Boolean), "").SetOrdinal(0)
