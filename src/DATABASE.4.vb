@@ -374,7 +374,7 @@ Partial Public Class DATABASE
     Public Function popola_dataset_con_where_e_due_and_embedded(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal nomecolonna2 As String, ByVal nomecolonna_where As String, ByVal nomecolonnauguaglianza_where As String, ByVal nomecolonna_con_and As String, ByVal nomecolonnauguaglianza_con_and As String, ByVal nomecolonna_con_secondo_and As String, ByVal nomecolonnauguaglianza_con_secondo_and As String) As DataSet
         popola_dataset_con_where_e_due_and_embedded = New DataSet
         Dim data As SqlCeDataReader
-        comando = New SqlCeCommand("select " & nomecolonna1 & "," & nomecolonna2 & " FROM " & nometabella & " where " & nomecolonna_where & " = @valore and " & nomecolonna_con_and & " = @valore2 or " & nomecolonna_con_secondo_and & " = @valore3 order by " & nomecolonna1 & " ASC", connessione)
+        comando = New SqlCeCommand("select " & nomecolonna1 & "," & nomecolonna2 & " FROM " & nometabella & " where " & nomecolonna_where & " = @valore and " & nomecolonna_con_and & " = @valore2 and " & nomecolonna_con_secondo_and & " = @valore3 order by " & nomecolonna1 & " ASC", connessione)
         comando.Parameters.AddWithValue("@valore", If(nomecolonnauguaglianza_where, String.Empty))
         comando.Parameters.AddWithValue("@valore2", If(nomecolonnauguaglianza_con_and, String.Empty))
         comando.Parameters.AddWithValue("@valore3", If(nomecolonnauguaglianza_con_secondo_and, String.Empty))
