@@ -1,13 +1,11 @@
 Public Class JobsTests
-    Private Const Clienti As String = "create table clienti (ID int, nome nvarchar(50), citta nvarchar(50))"
-
     <Fact>
     Sub J1_apre_il_database()
         Dim cartella As String = NuovaCartella()
         Dim spedito As String = "spedito_" & Guid.NewGuid().ToString("N") & ".sdf"
         Dim connessione As New SqlCeConnection("Data Source=" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, spedito))
         connessione.Open()
-        Call New SqlCeCommand(Clienti, connessione).ExecuteNonQuery()
+        Call New SqlCeCommand(TabellaClienti, connessione).ExecuteNonQuery()
         connessione.Close()
 
         Dim db As New Database.DATABASE(spedito)
@@ -28,7 +26,7 @@ Public Class JobsTests
 
     <Fact>
     Sub J2_aggiunge_una_riga()
-        Dim db = NuovoDatabase(Clienti)
+        Dim db = NuovoDatabase(TabellaClienti)
         db.Inserisci_3("clienti", "ID, nome, citta", 1, "Rossi", "Roma")
         Dim riga = db.selezione("ID, nome, citta", "clienti").Tables("clienti").Rows(0)
         Assert.Equal({"1", "Rossi", "Roma"}, riga.ItemArray.Select(Function(v) CStr(v)).ToArray())
@@ -36,30 +34,23 @@ Public Class JobsTests
 
     <Fact>
     Sub J3_modifica_solo_la_riga_scelta()
-        Dim db = NuovoDatabase(Clienti)
-        db.Inserisci_3("clienti", "ID, nome, citta", 1, "Rossi", "Roma")
-        db.Inserisci_3("clienti", "ID, nome, citta", 2, "Bianchi", "Milano")
-        db.modifica_2("clienti", "nome", "Verdi", "citta", "Napoli", "ID", 2)
+        Dim db = ConClienti()
+        db.modifica_2("clienti", "nome", "Neri", "citta", "Napoli", "ID", 2)
         Dim dati = db.selezione_orderby("nome, citta", "clienti")
-        Assert.Equal("Rossi,Verdi", Righe(dati, "clienti", "nome"))
-        Assert.Equal("Roma,Napoli", Righe(dati, "clienti", "citta"))
+        Assert.Equal("Rossi,Neri,Verdi", Righe(dati, "clienti", "nome"))
+        Assert.Equal("Roma,Napoli,Roma", Righe(dati, "clienti", "citta"))
     End Sub
 
     <Fact>
     Sub J4_elimina_solo_le_righe_scelte()
-        Dim db = NuovoDatabase(Clienti)
-        db.Inserisci_3("clienti", "ID, nome, citta", 1, "Rossi", "Roma")
-        db.Inserisci_3("clienti", "ID, nome, citta", 2, "Bianchi", "Milano")
-        db.elimina_1("clienti", "ID", 1)
+        Dim db = ConClienti()
+        db.elimina_1("clienti", "citta", "Roma")
         Assert.Equal("Bianchi", Righe(db.selezione("nome", "clienti"), "clienti", "nome"))
     End Sub
 
     <Fact>
     Sub J5_legge_le_righe_in_un_DataSet()
-        Dim db = NuovoDatabase(Clienti)
-        db.Inserisci_3("clienti", "ID, nome, citta", 1, "Rossi", "Roma")
-        db.Inserisci_3("clienti", "ID, nome, citta", 2, "Bianchi", "Milano")
-        db.Inserisci_3("clienti", "ID, nome, citta", 3, "Verdi", "Roma")
+        Dim db = ConClienti()
         Assert.Equal("Rossi,Verdi", Righe(db.selezione_con_where("nome", "clienti", "citta", "Roma"), "clienti", "nome"))
         Dim conSpunta = db.selezione_con_where_LIKE_CONTIENE("nome", "clienti", "citta = 'Milano'", True).Tables("clienti")
         Assert.Equal(" ", conSpunta.Columns(0).ColumnName)

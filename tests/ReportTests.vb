@@ -5,6 +5,77 @@ Public Class ReportTests
         Return d.Day & "/" & d.Month & "/" & d.Year
     End Function
 
+    ' Rows dated around today, some written without a leading zero and one with it.
+    Private Shared Function ConDate(ByRef date_righe As Date()) As Database.DATABASE
+        Dim oggi As Date = Date.Today
+        Dim inizio_mese As New Date(oggi.Year, oggi.Month, 1)
+        date_righe = {oggi, inizio_mese, inizio_mese.AddDays(-1), inizio_mese.AddMonths(-1), New Date(oggi.Year - 1, 1, 2), New Date(oggi.Year + 1, 1, 1), New Date(oggi.Year - 2, 12, 31)}
+        Dim db = NuovoDatabase(Vendite)
+        For i As Integer = 0 To date_righe.Length - 1
+            Dim testo As String = If(i = 1, date_righe(i).ToString("dd\/MM\/yyyy"), Giorno(date_righe(i)))
+            db.Inserisci_5("vendite", "ID, cliente, tipo, data, importo", i, "C" & i, "A", testo, 10 * (i + 1))
+        Next
+        db.cambia_stato(Stato.tutti)
+        Return db
+    End Function
+
+    <Fact>
+    Sub J11_ogni_periodo_prende_le_sue_righe()
+        Dim date_righe As Date() = Nothing
+        Dim db = ConDate(date_righe)
+        Dim oggi As Date = Date.Today
+        Dim inizio_mese As New Date(oggi.Year, oggi.Month, 1)
+        Dim periodi As New Dictionary(Of Periodo, Date()) From {
+            {Periodo.anno_corrente, {New Date(oggi.Year, 1, 1), New Date(oggi.Year, 12, 31)}},
+            {Periodo.anno_scorso, {New Date(oggi.Year - 1, 1, 1), New Date(oggi.Year - 1, 12, 31)}},
+            {Periodo.mese_corrente, {inizio_mese, inizio_mese.AddMonths(1).AddDays(-1)}},
+            {Periodo.mese_scorso, {inizio_mese.AddMonths(-1), inizio_mese.AddDays(-1)}},
+            {Periodo.da_a, {inizio_mese.AddMonths(-1).AddDays(1), oggi}}}
+        For Each periodo In periodi
+            db.cambia_periodo(periodo.Key)
+            Dim attese = Enumerable.Range(0, date_righe.Length).Where(Function(i) date_righe(i) >= periodo.Value(0) AndAlso date_righe(i) <= periodo.Value(1)).Select(Function(i) "C" & i)
+            Dim dati = db.gestisci_dati_temporali("data", Giorno(periodo.Value(0)), Giorno(periodo.Value(1)), "cliente", "vendite", "tipo = 'A'", "order by ID", False, "")
+            Assert.Equal(String.Join(",", attese), Righe(dati, "vendite", "cliente"))
+        Next
+    End Sub
+
+    <Fact>
+    Sub J11_somma_raggruppata_del_periodo()
+        Dim db = NuovoDatabase("create table movimenti (cliente nvarchar(50), tipo nvarchar(5), causale nvarchar(5), data nvarchar(10), importo int)")
+        Dim oggi As String = Giorno(Date.Today)
+        db.Inserisci_5("movimenti", "cliente, tipo, causale, data, importo", "Rossi", "A", "V", oggi, 10)
+        db.Inserisci_5("movimenti", "cliente, tipo, causale, data, importo", "Rossi", "A", "V", oggi, 5)
+        db.Inserisci_5("movimenti", "cliente, tipo, causale, data, importo", "Bianchi", "A", "V", oggi, 7)
+        db.Inserisci_5("movimenti", "cliente, tipo, causale, data, importo", "Rossi", "B", "V", oggi, 100)
+        db.Inserisci_5("movimenti", "cliente, tipo, causale, data, importo", "Rossi", "A", "R", oggi, 200)
+        db.Inserisci_5("movimenti", "cliente, tipo, causale, data, importo", "Rossi", "A", "V", Giorno(Date.Today.AddYears(-1)), 1000)
+        db.cambia_periodo(Periodo.anno_corrente)
+        db.cambia_stato(Stato.tutti)
+        Dim dati = db.gestione_andamento_per_date_con_where_and2("data", "", "", "cliente, sum(importo) as totale", "movimenti", "tipo", "A", "causale", "V", "cliente")
+        Dim totali = dati.Tables("movimenti").Rows.Cast(Of DataRow).ToDictionary(Function(r) CStr(r("cliente")), Function(r) CInt(r("totale")))
+        Assert.Equal(New Dictionary(Of String, Integer) From {{"Bianchi", 7}, {"Rossi", 15}}, totali)
+    End Sub
+
+    <Fact>
+    Sub J11_Gestione_andamento_azzera_le_griglie()
+        Dim db = NuovoDatabase(Vendite)
+        db.Inserisci_5("vendite", "ID, cliente, tipo, data, importo", 1, "Rossi", "A", Giorno(Date.Today), 10)
+        db.Inserisci_5("vendite", "ID, cliente, tipo, data, importo", 2, "Bianchi", "B", Giorno(Date.Today), 20)
+        db.cambia_periodo(Periodo.anno_corrente)
+        db.cambia_stato(Stato.tutti)
+        Using form As New Form()
+            Dim dati As New DataGridView(), supporto As New DataGridView()
+            form.Controls.Add(dati)
+            form.Controls.Add(supporto)
+            dati.Columns.Add("vecchia", "vecchia")
+            supporto.Columns.Add("vecchia", "vecchia")
+            Dim risultato = db.Gestione_andamento(dati, supporto, "data", "", "", "cliente, importo", "vendite", "tipo", "A")
+            Assert.Equal(0, dati.Columns.Count)
+            Assert.Equal(0, supporto.Columns.Count)
+            Assert.Equal("Rossi", Righe(risultato, "elenco", "cliente"))
+        End Using
+    End Sub
+
     <Fact>
     Sub Union_di_due_tabelle_nella_tabella_chiesta()
         Dim db = NuovoDatabase(Vendite)

@@ -2,6 +2,8 @@
 
 ' A DATABASE on a scratch folder, as the calling program builds it, with one table of its own.
 Module Scratch
+    Public Const TabellaClienti As String = "create table clienti (ID int, nome nvarchar(50), citta nvarchar(50))"
+
     Function NuovaCartella() As String
         Dim cartella As String = Path.Combine(Path.GetTempPath(), "dbtest_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(cartella)
@@ -15,6 +17,14 @@ Module Scratch
         Dim db As New Database.DATABASE("prova.sdf")
         db.connetti()
         Esegui(db, creaTabella)
+        Return db
+    End Function
+
+    Function ConClienti() As Database.DATABASE
+        Dim db = NuovoDatabase(TabellaClienti)
+        db.Inserisci_3("clienti", "ID, nome, citta", 1, "Rossi", "Roma")
+        db.Inserisci_3("clienti", "ID, nome, citta", 2, "Bianchi", "Milano")
+        db.Inserisci_3("clienti", "ID, nome, citta", 3, "Verdi", "Roma")
         Return db
     End Function
 
