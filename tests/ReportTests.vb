@@ -5,26 +5,18 @@ Public Class ReportTests
         Return d.Day & "/" & d.Month & "/" & d.Year
     End Function
 
-    ' Rows dated around today, some written without a leading zero and one with it.
-    Private Shared Function ConDate(ByRef date_righe As Date()) As Database.DATABASE
+    <Fact>
+    Sub J11_ogni_periodo_prende_le_sue_righe()
         Dim oggi As Date = Date.Today
         Dim inizio_mese As New Date(oggi.Year, oggi.Month, 1)
-        date_righe = {oggi, inizio_mese, inizio_mese.AddDays(-1), inizio_mese.AddMonths(-1), New Date(oggi.Year - 1, 1, 2), New Date(oggi.Year + 1, 1, 1), New Date(oggi.Year - 2, 12, 31)}
+        ' Rows dated around today, written without leading zeros but for one that has them.
+        Dim date_righe As Date() = {oggi, inizio_mese, inizio_mese.AddDays(-1), inizio_mese.AddMonths(-1), New Date(oggi.Year - 1, 1, 2), New Date(oggi.Year + 1, 1, 1), New Date(oggi.Year - 2, 12, 31)}
         Dim db = NuovoDatabase(Vendite)
         For i As Integer = 0 To date_righe.Length - 1
             Dim testo As String = If(i = 1, date_righe(i).ToString("dd\/MM\/yyyy"), Giorno(date_righe(i)))
             db.Inserisci_5("vendite", "ID, cliente, tipo, data, importo", i, "C" & i, "A", testo, 10 * (i + 1))
         Next
         db.cambia_stato(Stato.tutti)
-        Return db
-    End Function
-
-    <Fact>
-    Sub J11_ogni_periodo_prende_le_sue_righe()
-        Dim date_righe As Date() = Nothing
-        Dim db = ConDate(date_righe)
-        Dim oggi As Date = Date.Today
-        Dim inizio_mese As New Date(oggi.Year, oggi.Month, 1)
         Dim periodi As New Dictionary(Of Periodo, Date()) From {
             {Periodo.anno_corrente, {New Date(oggi.Year, 1, 1), New Date(oggi.Year, 12, 31)}},
             {Periodo.anno_scorso, {New Date(oggi.Year - 1, 1, 1), New Date(oggi.Year - 1, 12, 31)}},
