@@ -12,6 +12,7 @@ Partial Public Class DATABASE
         ' A new command is built on every call, so its parameter collection starts empty. Reusing
         ' the previous command would carry over the last call's parameters. The public field keeps
         ' pointing at this command after the method returns.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(sql1, connessione)
 
         Dim SQL As String
@@ -90,6 +91,7 @@ Partial Public Class DATABASE
 
         Dim sql1 As String = "select * from " + (nometabella + "")
         ' A fresh command per call keeps parameters from an earlier insert off this one.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(sql1, connessione)
 
         Dim SQL As String
@@ -160,6 +162,7 @@ Partial Public Class DATABASE
 
         Dim sql1 As String = "select * from " + (nometabella + "")
         ' A new command per call keeps parameters from any earlier insert off this one.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(sql1, connessione)
 
         Dim SQL As String

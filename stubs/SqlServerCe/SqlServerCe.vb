@@ -39,6 +39,7 @@ Public Class SqlCeParameterCollection
 End Class
 
 Public Class SqlCeCommand
+    Implements IDisposable
     Private Shared ReadOnly Converti103 As New Regex("convert\s*\(\s*datetime\s*,\s*('(?:[^']|'')*'|[^,()']+?)\s*,\s*103\s*\)", RegexOptions.IgnoreCase)
     Private Shared ReadOnly Parametro As New Regex("'(?:[^']|'')*'|@\w+")
     Private ReadOnly connessione As SqlCeConnection
@@ -57,6 +58,10 @@ Public Class SqlCeCommand
     Public Function ExecuteReader() As SqlCeDataReader
         Return New SqlCeDataReader(PerSqlite().ExecuteReader())
     End Function
+
+    ' Each execution makes its own SQLite command, so there is nothing held here to release.
+    Public Sub Dispose() Implements IDisposable.Dispose
+    End Sub
 
     ' The SQLite command of this text and these parameters, names lowered on both sides.
     Friend Function PerSqlite() As SqliteCommand
