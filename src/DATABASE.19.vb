@@ -34,6 +34,7 @@ ByVal PARAM_76 As Object, ByVal PARAM_77 As Object, ByVal PARAM_78 As Object)
         ' A new command is built on every call so its Parameters collection starts empty. Reusing
         ' the previous command would keep the 78 parameters from the last insert beside the new
         ' ones.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(sql, connessione)
         ' Table and column names cannot be passed as query parameters, so they go into the text
         ' unchanged. They must already be valid identifiers for this database. Only the values
@@ -167,6 +168,7 @@ ByVal PARAM_76 As Object, ByVal PARAM_77 As Object, ByVal PARAM_78 As Object, By
         Dim sql = "select * from " & nometabella & ""
         ' A fresh command is created per call so the parameters from an earlier insert are not
         ' carried over.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(sql, connessione)
         ' The placeholder list runs from @PARAM_1 to @PARAM_79, one more than Inserisci_78. Its
         ' length must stay equal to the number of parameters added below and to the number of
