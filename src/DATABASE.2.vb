@@ -92,11 +92,10 @@ Partial Public Class DATABASE
         Else
             If MioDatareader.Read Then
                 selezione_con_where_classico_valore = MioDatareader(nome_colonna_1)
-            Else
-                ' disconnetti is called here only when no row is found.
-                disconnetti()
             End If
         End If
+        MioDatareader.Close()
+        disconnetti()
     End Function
     ''' <summary>
     ''' There is no connetti call: Fill opens connessione if it is closed and leaves it in the state
