@@ -27,6 +27,7 @@ Partial Public Class DATABASE
 
         ' A new command replaces the shared comando field on every call. Two calls on the same
         ' instance at the same time would therefore overwrite each other's command and parameters.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand("select * from " & nometabella & "", connessione)
 
 #Region "Parametri"
