@@ -12,6 +12,7 @@ Partial Public Class DATABASE
         ' call never carry into this insert. The command uses the shared connessione, which must
         ' already be open when ExecuteNonQuery runs, or SqlCeCommand throws
         ' InvalidOperationException.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New System.Data.SqlServerCe.SqlCeCommand(query, connessione)
 
         ' The table and column names are joined in as raw SQL text because identifiers cannot be
