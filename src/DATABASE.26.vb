@@ -33,6 +33,7 @@ Partial Public Class DATABASE
         ' is bound to connessione, which must already be open when ExecuteNonQuery runs, because
         ' this method neither opens nor closes it. The text given here is replaced by the insert
         ' statement before anything executes.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlServerCe.SqlCeCommand("select * from " + nometabella + "", connessione)
 
         ' The nth placeholder fills the nth column named in nomeelencocolonne. The list must
