@@ -213,6 +213,7 @@ Partial Public Class DATABASE
         ' command is built on every call so that its Parameters collection starts empty. Reusing
         ' the command from a previous call would add @PARAM_1 a second time. After this method
         ' returns, comando still holds these 200 values until it is assigned again.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlServerCe.SqlCeCommand(frase, connessione)
         'Dichiarazione variabile Stringa
         Dim search As String
