@@ -14,6 +14,7 @@ Partial Public Class DATABASE
         ' connessione. The caller must open it before calling, or ExecuteNonQuery throws. Because
         ' the field is shared, two calls running at the same time on one instance would overwrite
         ' each other's command.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlServerCe.SqlCeCommand(sql, connessione)
         ' Table and column names cannot be passed as parameters, so nometabella and
         ' nomeelencocolonne go into the statement text exactly as the caller gives them. Any name
