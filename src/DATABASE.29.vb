@@ -18,6 +18,7 @@ Partial Public Class DATABASE
         ' A new command is made on every call, so its Parameters collection starts empty. Reusing
         ' the previous comando would carry over the parameters from the last call. The command is
         ' bound to connessione here, and the insert runs on that connection.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(elenco, connessione)
 
         ' Despite its name, this variable holds the insert statement, not a select.
