@@ -249,7 +249,7 @@ Partial Public Class DATABASE
 
     Public Function selezione_con_where_e_and_con_colonna_checkbox_ASC(ByVal nome_elenco_colonne As String, ByVal nometabella As String, ByVal nomecolonna_con_where As String, ByVal ID_titolare As Integer, ByVal nomecolonna_con_and As String, ByVal ID_titolare2 As String, ByVal orderby As String) As DataSet
 
-        Me.comando = New SqlCeCommand("select " & nome_elenco_colonne & " FROM " & nometabella & " where " & nomecolonna_con_where & " ='" & ID_titolare & "' and " & nomecolonna_con_and & " =@ID_titolare2 order by '" & orderby & "'DESC ", connessione)
+        Me.comando = New SqlCeCommand("select " & nome_elenco_colonne & " FROM " & nometabella & " where " & nomecolonna_con_where & " ='" & ID_titolare & "' and " & nomecolonna_con_and & " =@ID_titolare2 order by " & orderby & " DESC ", connessione)
         Me.comando.Parameters.AddWithValue("@ID_titolare2", If(ID_titolare2, ""))
         MioDataAdapter = New SqlCeDataAdapter(comando)
         MioDataSet = New DataSet
@@ -351,7 +351,10 @@ Partial Public Class DATABASE
         Dim ultimo_id As Integer
         Dim codice_progressivo As String
 
-        ultimo_id = MioDataSet.Tables("soggetti").Rows.Count
+        ultimo_id = 0
+        For Each riga As DataRow In MioDataSet.Tables("soggetti").Rows
+            If Not IsDBNull(riga.Item(0)) AndAlso CInt(Val(riga.Item(0))) > ultimo_id Then ultimo_id = CInt(Val(riga.Item(0)))
+        Next
 
         ultimo_id = ultimo_id + 1
 
@@ -364,7 +367,7 @@ Partial Public Class DATABASE
         ElseIf ultimo_id > 9999 And ultimo_id <= 99999 Then
             codice_progressivo = ultimo_id
         Else
-
+            codice_progressivo = ultimo_id
         End If
 
         Return codice_progressivo

@@ -22,7 +22,7 @@ Public Class ValoriTests
         Dim db = ConRighe()
         Assert.Equal(4, db.leggere_ultimo_id("clienti", "ID"))
         Assert.Equal(5, db.leggere_ultimo_id_piu_uno("clienti", "ID"))
-        Assert.Equal("0004", db.numero_progressivo_codice("clienti", "ID"))
+        Assert.Equal("0005", db.numero_progressivo_codice("clienti", "ID"))
     End Sub
 
     <Fact>
