@@ -51,6 +51,7 @@ Partial Public Class DATABASE
         ' held before. Any other member that reads comando afterwards sees this insert command and
         ' its 226 parameters. connessione is used as it stands and is never opened or closed here,
         ' so it must already be open before this method is called.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New System.Data.SqlServerCe.SqlCeCommand(sql, connessione)
         ' The table name and the column list are joined into the SQL text exactly as given, so
         ' they must already be valid SQL for the target table. Only the values travel as
