@@ -5,7 +5,7 @@ Partial Public Class DATABASE
     ''' Sets twelve columns on every row of nometabella whose nomecolonna_where equals
     ''' nomeoggetto_uguaglianza, pairing each nomecolonnaN with PARAM_N. If no row matches, nothing
     ''' changes and no error is raised. If several rows match, all of them are set. Any exception is
-    ''' caught and dropped, so the caller gets no sign of whether the update ran.
+    ''' passed on to the caller.
     ''' </summary>
     Public Sub modifica_12(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, ByVal nomecolonna2 As String, ByVal PARAM_2 As Object, ByVal nomecolonna3 As String, ByVal PARAM_3 As Object, ByVal nomecolonna4 As String, ByVal PARAM_4 As Object, ByVal nomecolonna5 As String, ByVal PARAM_5 As Object, ByVal nomecolonna6 As String, ByVal PARAM_6 As Object, ByVal nomecolonna7 As String, ByVal PARAM_7 As Object, ByVal nomecolonna8 As String, ByVal PARAM_8 As Object, ByVal nomecolonna9 As String, ByVal PARAM_9 As Object, ByVal nomecolonna10 As String, ByVal PARAM_10 As Object, ByVal nomecolonna11 As String, ByVal PARAM_11 As Object, ByVal nomecolonna12 As String, ByVal PARAM_12 As Object, ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
         Try
@@ -39,12 +39,12 @@ Partial Public Class DATABASE
             ' The count of affected rows returned here is not kept.
             comando.ExecuteNonQuery()
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     ''' <summary>
-    ''' Same contract as modifica_12 with a thirteenth column pair. Failures are likewise caught and
-    ''' not passed on.
+    ''' Same contract as modifica_12 with a thirteenth column pair. Failures are likewise passed on
+    ''' to the caller.
     ''' </summary>
     Public Sub modifica_13(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, ByVal nomecolonna2 As String, ByVal PARAM_2 As Object, ByVal nomecolonna3 As String, ByVal PARAM_3 As Object, ByVal nomecolonna4 As String, ByVal PARAM_4 As Object, ByVal nomecolonna5 As String, ByVal PARAM_5 As Object, ByVal nomecolonna6 As String, ByVal PARAM_6 As Object, ByVal nomecolonna7 As String, ByVal PARAM_7 As Object, ByVal nomecolonna8 As String, ByVal PARAM_8 As Object, ByVal nomecolonna9 As String, ByVal PARAM_9 As Object, ByVal nomecolonna10 As String, ByVal PARAM_10 As Object, ByVal nomecolonna11 As String, ByVal PARAM_11 As Object, ByVal nomecolonna12 As String, ByVal PARAM_12 As Object, ByVal nomecolonna13 As String, ByVal PARAM_13 As Object, ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
         Try
@@ -70,12 +70,12 @@ Partial Public Class DATABASE
             comando.CommandText = strsql
             comando.ExecuteNonQuery()
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     ''' <summary>
-    ''' Same contract as modifica_12 with fourteen column pairs. Failures are caught and not passed
-    ''' on.
+    ''' Same contract as modifica_12 with fourteen column pairs. Failures are passed on to the
+    ''' caller.
     ''' </summary>
     Public Sub modifica_14(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, ByVal nomecolonna2 As String, ByVal PARAM_2 As Object, ByVal nomecolonna3 As String, ByVal PARAM_3 As Object, ByVal nomecolonna4 As String, ByVal PARAM_4 As Object, ByVal nomecolonna5 As String, ByVal PARAM_5 As Object, ByVal nomecolonna6 As String, ByVal PARAM_6 As Object, ByVal nomecolonna7 As String, ByVal PARAM_7 As Object, ByVal nomecolonna8 As String, ByVal PARAM_8 As Object, ByVal nomecolonna9 As String, ByVal PARAM_9 As Object, ByVal nomecolonna10 As String, ByVal PARAM_10 As Object, ByVal nomecolonna11 As String, ByVal PARAM_11 As Object, ByVal nomecolonna12 As String, ByVal PARAM_12 As Object, ByVal nomecolonna13 As String, ByVal PARAM_13 As Object, ByVal nomecolonna14 As String, ByVal PARAM_14 As Object, ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
         Try
@@ -100,12 +100,12 @@ Partial Public Class DATABASE
             comando.CommandText = strsql
             comando.ExecuteNonQuery()
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     ''' <summary>
-    ''' Same contract as modifica_12 with fifteen column pairs. Failures are caught and not passed
-    ''' on.
+    ''' Same contract as modifica_12 with fifteen column pairs. Failures are passed on to the
+    ''' caller.
     ''' </summary>
     Public Sub modifica_15(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, ByVal nomecolonna2 As String, ByVal PARAM_2 As Object, ByVal nomecolonna3 As String, ByVal PARAM_3 As Object, ByVal nomecolonna4 As String, ByVal PARAM_4 As Object, ByVal nomecolonna5 As String, ByVal PARAM_5 As Object, ByVal nomecolonna6 As String, ByVal PARAM_6 As Object, ByVal nomecolonna7 As String, ByVal PARAM_7 As Object, ByVal nomecolonna8 As String, ByVal PARAM_8 As Object, ByVal nomecolonna9 As String, ByVal PARAM_9 As Object, ByVal nomecolonna10 As String, ByVal PARAM_10 As Object, ByVal nomecolonna11 As String, ByVal PARAM_11 As Object, ByVal nomecolonna12 As String, ByVal PARAM_12 As Object, ByVal nomecolonna13 As String, ByVal PARAM_13 As Object, ByVal nomecolonna14 As String, ByVal PARAM_14 As Object, ByVal nomecolonna15 As String, ByVal PARAM_15 As Object, ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
         Try
@@ -131,7 +131,7 @@ Partial Public Class DATABASE
             comando.CommandText = strsql
             comando.ExecuteNonQuery()
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
@@ -169,8 +169,8 @@ Partial Public Class DATABASE
         comando.ExecuteNonQuery()
     End Sub
     ''' <summary>
-    ''' Same contract as modifica_12 with seventeen column pairs. Failures are caught and not passed
-    ''' on.
+    ''' Same contract as modifica_12 with seventeen column pairs. Failures are passed on to the
+    ''' caller.
     ''' </summary>
     Public Sub modifica_17(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, ByVal nomecolonna2 As String, ByVal PARAM_2 As Object, ByVal nomecolonna3 As String, ByVal PARAM_3 As Object, ByVal nomecolonna4 As String, ByVal PARAM_4 As Object, ByVal nomecolonna5 As String, ByVal PARAM_5 As Object, ByVal nomecolonna6 As String, ByVal PARAM_6 As Object, ByVal nomecolonna7 As String, ByVal PARAM_7 As Object, ByVal nomecolonna8 As String, ByVal PARAM_8 As Object, ByVal nomecolonna9 As String, ByVal PARAM_9 As Object, ByVal nomecolonna10 As String, ByVal PARAM_10 As Object, ByVal nomecolonna11 As String, ByVal PARAM_11 As Object, ByVal nomecolonna12 As String, ByVal PARAM_12 As Object, ByVal nomecolonna13 As String, ByVal PARAM_13 As Object, ByVal nomecolonna14 As String, ByVal PARAM_14 As Object, ByVal nomecolonna15 As String, ByVal PARAM_15 As Object, ByVal nomecolonna16 As String, ByVal PARAM_16 As Object, ByVal nomecolonna17 As String, ByVal PARAM_17 As Object, ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
         Try
@@ -201,7 +201,7 @@ Partial Public Class DATABASE
             comando.CommandText = strsql
             comando.ExecuteNonQuery()
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 #End Region
