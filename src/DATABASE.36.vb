@@ -57,9 +57,9 @@ Partial Public Class DATABASE
     End Sub
 
     ''' <summary>
-    ''' Runs the same update as modifica_23, but with 25 columns. Any exception lands in the empty
-    ''' Catch and is dropped. This includes a closed connection, an unknown column, or a value the
-    ''' column cannot hold. The caller gets no signal whether the row changed.
+    ''' Runs the same update as modifica_23, but with 25 columns. Any exception is rethrown from the
+    ''' Catch and reaches the caller. This includes a closed connection, an unknown column, or a value
+    ''' the column cannot hold.
     ''' </summary>
     Sub modifica_25(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, ByVal nomecolonna2 As String, ByVal PARAM_2 As Object, ByVal nomecolonna3 As String, ByVal PARAM_3 As Object, ByVal nomecolonna4 As String, ByVal PARAM_4 As Object, ByVal nomecolonna5 As String, ByVal PARAM_5 As Object, ByVal nomecolonna6 As String, ByVal PARAM_6 As Object, ByVal nomecolonna7 As String, ByVal PARAM_7 As Object, ByVal nomecolonna8 As String, ByVal PARAM_8 As Object, ByVal nomecolonna9 As String, ByVal PARAM_9 As Object, ByVal nomecolonna10 As String, ByVal PARAM_10 As Object, ByVal nomecolonna11 As String, ByVal PARAM_11 As Object, ByVal nomecolonna12 As String, ByVal PARAM_12 As Object, ByVal nomecolonna13 As String, ByVal PARAM_13 As Object, ByVal nomecolonna14 As String, ByVal PARAM_14 As Object, ByVal nomecolonna15 As String, ByVal PARAM_15 As Object, ByVal nomecolonna16 As String, ByVal PARAM_16 As Object, ByVal nomecolonna17 As String, ByVal PARAM_17 As Object, ByVal nomecolonna18 As String, ByVal PARAM_18 As Object, ByVal nomecolonna19 As String, ByVal PARAM_19 As Object, ByVal nomecolonna20 As String, ByVal PARAM_20 As Object, ByVal nomecolonna21 As String, ByVal PARAM_21 As Object, ByVal nomecolonna22 As String, ByVal PARAM_22 As Object, ByVal nomecolonna23 As String, ByVal PARAM_23 As Object, ByVal nomecolonna24 As String, ByVal PARAM_24 As Object, ByVal nomecolonna25 As String, ByVal PARAM_25 As Object, ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
         Try
@@ -99,7 +99,7 @@ Partial Public Class DATABASE
             comando.CommandText = commandoextra
             comando.ExecuteNonQuery()
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
