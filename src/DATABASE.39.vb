@@ -90,8 +90,9 @@ Partial Public Class DATABASE
         Catch ex As Exception
 
             ' Every error ends here, including a closed connection, a wrong name or a type
-            ' mismatch. The method then returns normally, with the row left as it was.
+            ' mismatch. After the message the error is passed on to the caller.
             MsgBox(ex.ToString)
+            Throw
 
         End Try
     End Sub
@@ -173,9 +174,9 @@ Partial Public Class DATABASE
 
         Catch ex As Exception
 
-            ' Every error ends here, and the method returns normally. The caller gets no sign that
-            ' the update failed.
+            ' Every error ends here. After the message the error is passed on to the caller.
             MsgBox(ex.ToString)
+            Throw
 
         End Try
     End Sub
