@@ -72,10 +72,11 @@ Partial Public Class DATABASE
             ' missing connection throws here, and the catch below reports it.
             comando.ExecuteNonQuery()
         Catch ex As Exception
-            ' Every failure ends here, and the method then returns normally, so the caller cannot
-            ' tell an update that failed from one that changed zero rows. The message box blocks
-            ' until the user closes it.
+            ' Every failure ends here, and after the message the error is passed on to the caller,
+            ' so the caller can tell an update that failed from one that changed zero rows. The
+            ' message box blocks until the user closes it.
             MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
 
@@ -138,9 +139,10 @@ Partial Public Class DATABASE
             comando.CommandText = str
             comando.ExecuteNonQuery()
         Catch ex As Exception
-            ' As in modifica_40, the error is only shown to the user, and the method returns
-            ' normally.
+            ' As in modifica_40, the error is shown to the user and then passed on to the
+            ' caller.
             MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
 End Class
