@@ -52,6 +52,7 @@ Partial Public Class DATABASE
         Try
             Dim s As String
             s = "select * from " & nometabella & ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(s, connessione)
 
             Dim query As String
@@ -164,16 +165,16 @@ Partial Public Class DATABASE
             comando.ExecuteNonQuery()
 
         Catch ex As Exception
-            ' Every failure stops here and the method returns normally, so the caller cannot tell
-            ' whether the update happened. ex.ToString shows the full exception text and stack
-            ' trace to the user.
+            ' Every failure is shown here and then passed on to the caller. ex.ToString shows the
+            ' full exception text and stack trace to the user.
             MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
     ''' <summary>
     ''' Same as modifica_42 with a 43rd column and value pair. The same rules apply: names go into
     ''' the SQL text, values are parameters, every matching row is updated, and errors are shown and
-    ''' not passed on.
+    ''' then passed on.
     ''' </summary>
     Public Sub modifica_43(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, _
    ByVal nomecolonna2 As String, ByVal PARAM_2 As Object, _
@@ -222,6 +223,7 @@ Partial Public Class DATABASE
         Try
             Dim s As String
             s = "select * from " & nometabella & ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(s, connessione)
 
             Dim query As String
@@ -329,8 +331,9 @@ Partial Public Class DATABASE
             comando.ExecuteNonQuery()
 
         Catch ex As Exception
-            ' As in modifica_42, the caller is not told of the failure. Only the user sees it.
+            ' As in modifica_42, the failure is shown to the user and then passed on to the caller.
             MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
 End Class
