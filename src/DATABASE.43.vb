@@ -86,8 +86,9 @@ Partial Public Class DATABASE
         Catch excp As Exception
             ' Every error ends here, including type conversions and unknown column names. The box
             ' shows excp.ToString with the type, message and stack trace, and it blocks until
-            ' closed. Nothing is rethrown, so the caller cannot tell success from failure.
+            ' closed. The error is then rethrown, so the caller can tell success from failure.
             MsgBox(excp.ToString)
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -157,6 +158,7 @@ Partial Public Class DATABASE
             comando.ExecuteNonQuery()
         Catch excp As Exception
             MsgBox(excp.ToString)
+            Throw
         End Try
     End Sub
 End Class
