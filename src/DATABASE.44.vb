@@ -12,6 +12,7 @@ Partial Public Class DATABASE
             ' This select text is never run. It is replaced by the update text before execution,
             ' and the parameters added in between stay attached to the command.
             Dim istruzione_comando As String = "select * from " & nometabella & ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(istruzione_comando, connessione)
             Dim tmp As String
             ' Table and column names are joined into the SQL text as given, so each must be a
