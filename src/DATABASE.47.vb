@@ -156,6 +156,7 @@ ByVal nomeoggetto_uguaglianza As Object)
 
         ' The command is tied to connessione here. Its text is replaced before it runs, and the
         ' parameters added below stay in the collection when that happens.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(q, connessione)
 
         Dim z As String
