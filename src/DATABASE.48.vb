@@ -88,6 +88,7 @@ Partial Public Class DATABASE
         ' A fresh command replaces whatever the shared field held, so no parameters carry over
         ' from an earlier call. The connection must already be open when the command executes,
         ' because this method neither opens nor closes it.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(query_select, connessione)
 
         ' Table and column names are pasted into the text exactly as given, while the values
