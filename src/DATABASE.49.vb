@@ -115,9 +115,10 @@ Partial Public Class DATABASE
             comando.ExecuteNonQuery()
         Catch ex As Exception
             ' Every exception ends here, including a closed or missing connection and a bad table
-            ' or column name. It is only shown to the user and never rethrown, so callers continue
-            ' as if the update succeeded.
+            ' or column name. It is shown to the user and then rethrown, so callers learn that the
+            ' update failed.
             MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
 
