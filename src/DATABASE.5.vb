@@ -225,6 +225,7 @@ Partial Public Class DATABASE
                 reader.Close()
             End Using
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -259,6 +260,7 @@ Partial Public Class DATABASE
                 reader.Close()
             End Using
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -287,6 +289,7 @@ Partial Public Class DATABASE
                 reader.Close()
             End Using
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -453,6 +456,7 @@ Partial Public Class DATABASE
                 reader.Close()
             End Using
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -479,6 +483,7 @@ Partial Public Class DATABASE
                 reader.Close()
             End Using
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
