@@ -198,6 +198,7 @@ Partial Public Class DATABASE
             ' names added below are the only ones on it. A command kept from an earlier call would
             ' still carry that call's parameters. The command is stored in the shared field
             ' comando, so it stays referenced after this sub returns.
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New Data.SqlServerCe.SqlCeCommand(selezione, connessione)
 
             Dim aggiornamento As String
