@@ -224,6 +224,7 @@ Partial Public Class DATABASE
             ' command comando held before. connessione has to be open by the time ExecuteNonQuery
             ' runs. If it is not, ADO.NET raises InvalidOperationException, which the Catch below
             ' turns into a message box.
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(str1, connessione)
 
             ' Only the values travel as parameters. The table name and all 201 column names are
