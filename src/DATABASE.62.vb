@@ -68,6 +68,7 @@ Partial Public Class DATABASE
         ' comando is a field, so each call replaces whatever command it held before. The
         ' parameters below are added to this new command, and its text is set to the update before
         ' it runs.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlServerCe.SqlCeCommand(str, connessione)
         Dim update As String
         ' Table and column names are pasted into the text as given, so each must be a valid column
