@@ -90,7 +90,7 @@ Partial Public Class DATABASE
 
         End If
 
-        comando = New SqlCeCommand("select " & nome_elenco_colonne & " FROM " & nometabella & " where " & colonne_where & " " & resto_query & "", connessione)
+        comando = New SqlCeCommand("select " & nome_elenco_colonne & " FROM " & nometabella & " where " & colonne_where & " " & Stringa_Where_periodi & " " & resto_query & "", connessione)
         MioDataAdapter = New SqlCeDataAdapter(comando)
         MioDataSet = New DataSet()
         MioDataAdapter.Fill(MioDataSet, nometabella)
@@ -125,7 +125,10 @@ Partial Public Class DATABASE
 
         End If
 
-        comando = New SqlCeCommand("select " & nome_elenco_colonne & " FROM " & nometabella & " " & resto_query & "", connessione)
+        If Stringa_Where_periodi <> "" Then
+            Stringa_Where_periodi = " where 1=1 " & Stringa_Where_periodi
+        End If
+        comando = New SqlCeCommand("select " & nome_elenco_colonne & " FROM " & nometabella & " " & Stringa_Where_periodi & " " & resto_query & "", connessione)
         MioDataAdapter = New SqlCeDataAdapter(comando)
         MioDataSet = New DataSet()
         MioDataAdapter.Fill(MioDataSet, nometabella)
