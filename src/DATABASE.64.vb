@@ -11,9 +11,21 @@ Partial Public Class DATABASE
             data_DA = "and ((convert(datetime, " + _nome_colonnaDATA + ",103) between convert(datetime, '01/01/" + DateTime.Now.Year.ToString + "',103) and convert(datetime,'31/12/" + DateTime.Now.Year.ToString + "',103)))"
 
 
+        ElseIf stato_periodo = Periodo.anno_scorso Then
+            data_DA = "and ((convert(datetime, " + _nome_colonnaDATA + ",103) between convert(datetime, '01/01/" + (DateTime.Now.Year - 1).ToString + "',103) and convert(datetime,'31/12/" + (DateTime.Now.Year - 1).ToString + "',103)))"
+
+
         ElseIf stato_periodo = Periodo.mese_corrente Then
 
             data_DA = "and ((convert(datetime," + _nome_colonnaDATA + ",103) between convert(datetime, '01/" + DateTime.Now.Month.ToString + "/" + DateTime.Now.Year.ToString + "',103) and convert(datetime,'" + DateTime.DaysInMonth(DateTime.Now.Year, DateTime.Now.Month).ToString + "/" + DateTime.Now.Month.ToString + "/" + DateTime.Now.Year.ToString + "',103)))"
+
+        ElseIf stato_periodo = Periodo.mese_scorso Then
+
+            If DateTime.Now.Month = 1 Then
+                data_DA = "and ((convert(datetime, " + _nome_colonnaDATA + ",103) between convert(datetime, '01/12/" + (DateTime.Now.Year - 1).ToString + "',103) and convert(datetime,'31/12/" + (DateTime.Now.Year - 1).ToString + "',103)))"
+            Else
+                data_DA = "and ((convert(datetime, " + _nome_colonnaDATA + ",103) between convert(datetime, '01/" + (DateTime.Now.Month - 1).ToString + "/" + DateTime.Now.Year.ToString + "',103) and convert(datetime,'" + DateTime.DaysInMonth(DateTime.Now.Year, DateTime.Now.Month - 1).ToString + "/" + (DateTime.Now.Month - 1).ToString + "/" + DateTime.Now.Year.ToString + "',103)))"
+            End If
 
         ElseIf stato_periodo = Periodo.da_a Then
 
@@ -23,7 +35,7 @@ Partial Public Class DATABASE
         End If
 
         If stato_stato = Stato.tutti Then
-            comando = New SqlCeCommand("select " + nome_elenco_colonne + " FROM " + nometabella + " where " + nomecolonna_con_where + " = @valore_where " + data_DA + " order by '" + colonna_orderby + "' DESC", connessione)
+            comando = New SqlCeCommand("select " + nome_elenco_colonne + " FROM " + nometabella + " where " + nomecolonna_con_where + " = @valore_where " + data_DA + " order by " + colonna_orderby + " DESC", connessione)
             comando.Parameters.AddWithValue("@valore_where", If(colonna_uguaglianza_where, ""))
             If stato_periodo = Periodo.da_a Then
                 comando.Parameters.AddWithValue("@data_DA", If(_Valore_data_DA, ""))
