@@ -180,7 +180,7 @@ Partial Public Class DATABASE
             ' both tables. In the da_a period, one @data_da/@data_a pair serves both halves. Both
             ' column lists must match in count and type. UNION drops rows that are identical
             ' across the two halves.
-            comando = New SqlCeCommand("select " + nome_elenco_colonne + " FROM " + nometabella + " where " + nomecolonna_con_where + " =@valore_where " + sql_progress_STATO_andamento_date + " and " + nomecolonna_con_and + " =@valore_and UNION select " + nome_elenco_colonne_UNI + " FROM " + nometabella_UNI + " where " + nomecolonna_con_where_UNI + " =@valore_where_uni " + sql_progress_STATO_andamento_date + " and " + nomecolonna_con_and_UNI + " =@valore_and_uni order by '" & orderby & "'", connessione)
+            comando = New SqlCeCommand("select " + nome_elenco_colonne + " FROM " + nometabella + " where " + nomecolonna_con_where + " =@valore_where " + sql_progress_STATO_andamento_date + " and " + nomecolonna_con_and + " =@valore_and UNION select " + nome_elenco_colonne_UNI + " FROM " + nometabella_UNI + " where " + nomecolonna_con_where_UNI + " =@valore_where_uni " + sql_progress_STATO_andamento_date + " and " + nomecolonna_con_and_UNI + " =@valore_and_uni order by " & orderby & "", connessione)
             comando.Parameters.AddWithValue("@valore_where", If(colonna_uguaglianza_where, ""))
             ' The second condition here takes its value from nomecolonna_condizione_and.
             comando.Parameters.AddWithValue("@valore_and", If(nomecolonna_condizione_and, ""))
