@@ -53,7 +53,7 @@ Partial Public Class DATABASE
             ' @valore_where appears in both OR branches, so one parameter binds both.
             ' nome_elenco_colonne2 is the GROUP BY list and must cover every non-aggregated column
             ' in nome_elenco_colonne.
-            comando = New SqlCeCommand("select " + nome_elenco_colonne + " FROM " + nometabella + " where " + data_da_usare + " and ((" + nomecolonna_con_where + " =@valore_where and " + nomecolonna_con_and + " =@valore_and) or (" + nomecolonna_con_where + " =@valore_where and " + nomecolonna_con_and2 + " =@valore_and2)) GROUP BY " + nome_elenco_colonne2 + " order by '" + colonna_orderby + "' DESC", connessione)
+            comando = New SqlCeCommand("select " + nome_elenco_colonne + " FROM " + nometabella + " where " + data_da_usare + " and ((" + nomecolonna_con_where + " =@valore_where and " + nomecolonna_con_and + " =@valore_and) or (" + nomecolonna_con_where + " =@valore_where and " + nomecolonna_con_and2 + " =@valore_and2)) GROUP BY " + nome_elenco_colonne2 + " order by " + colonna_orderby + " DESC", connessione)
             ' Nothing is passed as an empty string, so the parameter always has a string value.
             comando.Parameters.AddWithValue("@valore_where", If(colonna_uguaglianza_where, ""))
             comando.Parameters.AddWithValue("@valore_and", If(colonna_uguaglianza_and, ""))
@@ -160,7 +160,7 @@ Partial Public Class DATABASE
 
             ' When stato_periodo matches none of the periods, data_da_usare is empty and the query
             ' filters on the two matches alone.
-            comando = New SqlCeCommand("select " + nome_elenco_colonne + " FROM " + nometabella + " where ((" + nomecolonna_con_and + " =@valore_and) or (" + nomecolonna_con_and2 + " =@valore_and2)) " + data_da_usare + " GROUP BY " + nome_elenco_colonne2 + " order by '" + colonna_orderby + "' DESC", connessione)
+            comando = New SqlCeCommand("select " + nome_elenco_colonne + " FROM " + nometabella + " where ((" + nomecolonna_con_and + " =@valore_and) or (" + nomecolonna_con_and2 + " =@valore_and2)) " + data_da_usare + " GROUP BY " + nome_elenco_colonne2 + " order by " + colonna_orderby + " DESC", connessione)
             comando.Parameters.AddWithValue("@valore_and", If(colonna_uguaglianza_and, ""))
             comando.Parameters.AddWithValue("@valore_and2", If(colonna_uguaglianza_and2, ""))
             If stato_periodo = Periodo.da_a Then
