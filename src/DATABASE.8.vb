@@ -20,6 +20,7 @@ Partial Public Class DATABASE
         ' A new command is built on every call, so parameters added by an earlier insert never
         ' carry over into this one. connessione must already be assigned and open here, or
         ' ExecuteNonQuery below throws.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(sqlQuery, connessione)
 
         '</creazione del comando>
@@ -87,6 +88,7 @@ Partial Public Class DATABASE
 
         ' A new command on each call keeps earlier parameters from piling up. The connection must
         ' be open.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(sqlQuery, connessione)
 
         '</creazione del comando>
@@ -149,6 +151,7 @@ Partial Public Class DATABASE
 
         ' A new command on each call keeps earlier parameters from piling up. The connection must
         ' be open.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(sqlQuery, connessione)
 
         '</creazione del comando>
@@ -212,6 +215,7 @@ Partial Public Class DATABASE
 
         ' A new command on each call keeps earlier parameters from piling up. The connection must
         ' be open.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(sqlQuery, connessione)
 
         '</creazione del comando>
@@ -278,6 +282,7 @@ Partial Public Class DATABASE
 
         ' A new command on each call keeps earlier parameters from piling up. The connection must
         ' be open.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(sqlQuery, connessione)
 
         '</creazione del comando>
