@@ -94,7 +94,7 @@ Partial Public Class DATABASE
                 Directory.CreateDirectory(percorso_elenco_database & "\Impostazioni\")
                 File.Copy(IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location) & "\" & nome_database, nomefiledb_utente, False)
             Catch ex As Exception
-
+                Throw
             End Try
         End If
         If (Not fs4sic.Exists) Then
@@ -209,8 +209,9 @@ Partial Public Class DATABASE
         Try
             If connessione.State = ConnectionState.Closed Then connessione.Open()
         Catch ex As System.Data.SqlServerCe.SqlCeInvalidDatabaseFormatException
-            Dim engine As New SqlCeEngine("Data Source=" & nomefiledb_utente)
-            engine.Upgrade("Data Source=" & nomefiledb_utente)
+            Using engine As New SqlCeEngine("Data Source=" & nomefiledb_utente)
+                engine.Upgrade("Data Source=" & nomefiledb_utente)
+            End Using
             If connessione.State = ConnectionState.Closed Then connessione.Open()
         End Try
 

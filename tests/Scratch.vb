@@ -12,8 +12,12 @@ Module Scratch
         Return cartella
     End Function
 
+    ' The program ships its database beside itself; here an empty one, made where it is missing.
     Function NuovoDatabase(ByVal creaTabella As String) As Database.DATABASE
         NuovaCartella()
+        Dim spedito As New SqlCeConnection("Data Source=" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "prova.sdf"))
+        spedito.Open()
+        spedito.Close()
         Dim db As New Database.DATABASE("prova.sdf")
         db.connetti()
         Esegui(db, creaTabella)

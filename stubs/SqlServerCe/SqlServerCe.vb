@@ -162,7 +162,12 @@ Public Class SqlCeDataAdapter
 End Class
 
 Public Class SqlCeEngine
+    Implements IDisposable
+
     Public Sub New(ByVal connectionString As String)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
     End Sub
 
     Public Sub Upgrade(ByVal destConnectionString As String)
