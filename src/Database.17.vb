@@ -14,6 +14,7 @@ Partial Public Class DATABASE
         ' A fresh command is built on every call, so its Parameters collection starts empty.
         ' Reusing the previous command would add a second @PARAM_1 and the names would collide on
         ' the next insert.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlServerCe.SqlCeCommand(query_select, connessione)
         ' The table name and column list are placed into the SQL text exactly as given, so they
         ' must be valid SQL identifiers for this database. The column list must name 71 columns,
