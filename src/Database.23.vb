@@ -14,6 +14,7 @@ Partial Public Class DATABASE
         Dim strCodice As String = "select * from " & nometabella & ""
         ' A new command is built on every call, so parameters from an earlier call never pile up.
         ' Adding @PARAM_1 a second time to the same collection would give duplicate names.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(strCodice, connessione)
         Dim sql_comando As String
         ' The table and column names are joined into the statement text because identifiers cannot
