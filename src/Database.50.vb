@@ -150,6 +150,7 @@ Partial Public Class DATABASE
             ' replaces it with a new instance on the shared connessione, so the parameters added
             ' below start from an empty collection. The connection must already be open when
             ' ExecuteNonQuery runs, or ADO.NET throws and the message box shows the error.
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(str, connessione)
             ' Only the values travel as parameters. The table name, the 131 column names and the
             ' key column name are pasted into the SQL text as given, so each must be a valid
