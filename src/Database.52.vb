@@ -8,7 +8,7 @@ Partial Public Class DATABASE
     ''' rows changed are those where nomecolonna_where equals nomeoggetto_uguaglianza. None of the
     ''' 162 pairs is optional, so a caller that has fewer columns must still fill every slot. A key
     ''' that matches several rows updates all of them. A key that matches none changes nothing, and
-    ''' the caller is not told. Every failure ends in a message box and never reaches the caller.
+    ''' the caller is not told. Every failure is shown in a message box and then thrown again to the caller.
     ''' </summary>
     Public Sub modifica_161(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, ByVal nomecolonna2 As String, ByVal PARAM_2 As Object, _
                                    ByVal nomecolonna3 As String, ByVal PARAM_3 As Object, ByVal nomecolonna4 As String, ByVal PARAM_4 As Object, _
@@ -95,7 +95,7 @@ Partial Public Class DATABASE
 
 
         ' Every exception from building, binding or running the command lands in the single Catch
-        ' below. The Sub then returns normally, so the caller cannot tell a saved record from a
+        ' below. The exception is then thrown again, so the caller can tell a saved record from a
         ' failed one.
         Try
 
@@ -468,10 +468,11 @@ Partial Public Class DATABASE
 
         Catch EX As Exception
             ' EX.ToString() shows the exception type, message and stack trace, and inner
-            ' exceptions where there are any. The exception is not thrown again, so code after the
-            ' call runs as if the save had worked. A caller that must react to failure gets no
-            ' signal from this method.
+            ' exceptions where there are any. The exception is then thrown again, so code after the
+            ' call does not run as if the save had worked. A caller that must react to failure
+            ' receives the original exception.
             MsgBox(EX.ToString())
+            Throw
         End Try
     End Sub
 
