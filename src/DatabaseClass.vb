@@ -63,8 +63,8 @@ Partial Public Class DATABASE
                       ByVal nomecolonna77 As String, ByVal PARAM_77 As Object, ByVal nomecolonna78 As String, _
                       ByVal PARAM_78 As Object, _
                       ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
-        ' Every error is caught here and is not rethrown. The caller returns normally whether or
-        ' not the row was written, so it cannot tell success from failure.
+        ' Every error is shown here and then rethrown, so the caller can tell success from
+        ' failure.
         Try
             Dim sqlString2 As String
             Dim sqlString As String = "select * from " & nometabella & ""
@@ -172,8 +172,9 @@ Partial Public Class DATABASE
             comando.ExecuteNonQuery()
         Catch ex As Exception
             ' This shows the full exception text, including the stack trace, in a modal box.
-            ' Execution then continues after the box is closed.
+            ' The exception is passed on to the caller after the box is closed.
             MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
 End Class
