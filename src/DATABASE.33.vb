@@ -26,9 +26,8 @@ Partial Public Class DATABASE
     ''' all change. No match changes nothing and raises nothing.
     ''' </summary>
     Public Sub modifica_1(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
-        ' Any exception inside the Try ends in the empty Catch, such as a closed connection or an
-        ' unknown column name. Nothing is rethrown or returned, so the caller cannot tell whether
-        ' any row changed.
+        ' Any exception inside the Try, such as a closed connection or an unknown column name, is
+        ' rethrown from the Catch, so the caller can tell that no row changed.
         Try
 
             Dim squery As String = "select * from " + nometabella + ""
@@ -43,13 +42,14 @@ Partial Public Class DATABASE
             comando.CommandText = sql
             comando.ExecuteNonQuery()
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub
 
     ''' <summary>
-    ''' Runs the same statement as modifica_tutto, but errors are caught and discarded instead of
-    ''' reaching the caller.
+    ''' Runs the same statement as modifica_tutto, and errors are caught and rethrown to the
+    ''' caller.
     ''' </summary>
     Public Sub modifica_1v(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object)
         'qui non si mette la WHERE
@@ -62,6 +62,7 @@ Partial Public Class DATABASE
             comando.CommandText = sql
             comando.ExecuteNonQuery()
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub
@@ -92,6 +93,7 @@ Partial Public Class DATABASE
             comando.CommandText = sql
             comando.ExecuteNonQuery()
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub
@@ -112,6 +114,7 @@ Partial Public Class DATABASE
             comando.CommandText = sql
             comando.ExecuteNonQuery()
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub
@@ -133,6 +136,7 @@ Partial Public Class DATABASE
             comando.CommandText = sql
             comando.ExecuteNonQuery()
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub
@@ -154,6 +158,7 @@ Partial Public Class DATABASE
             comando.CommandText = sql
             comando.ExecuteNonQuery()
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub
@@ -195,6 +200,7 @@ Partial Public Class DATABASE
             comando.CommandText = sql
             comando.ExecuteNonQuery()
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub
@@ -262,6 +268,7 @@ Partial Public Class DATABASE
             comando.CommandText = sql
             comando.ExecuteNonQuery()
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub
@@ -274,8 +281,8 @@ Partial Public Class DATABASE
 
             Dim squery As String = "select * from " + nometabella + ""
             comando = New SqlCeCommand(squery, connessione)
-            ' Repeating a column name in the SET list makes the statement fail. Because of the
-            ' Try, the row is then left unchanged with no signal.
+            ' Repeating a column name in the SET list makes the statement fail. The row is then
+            ' left unchanged and the Catch passes the error on.
             Dim sql As String = "update " + nometabella + " set " + nomecolonna1 + " = @PARAM_1," + nomecolonna2 + " = @PARAM_2," + nomecolonna3 + " = @PARAM_3," + nomecolonna4 + " = @PARAM_4," + nomecolonna5 + " = @PARAM_5," + nomecolonna6 + " = @PARAM_6," + nomecolonna7 + " = @PARAM_7," + nomecolonna8 + " = @PARAM_8," + nomecolonna9 + " = @PARAM_9," + nomecolonna10 + " = @PARAM_10," + nomecolonna11 + " = @PARAM_11 where " + nomecolonna_where + " = @PARAM_WHERE"
             comando.Parameters.AddWithValue("@PARAM_WHERE", nomeoggetto_uguaglianza)
             comando.Parameters.AddWithValue("@PARAM_1", PARAM_1)
@@ -292,6 +299,7 @@ Partial Public Class DATABASE
             comando.CommandText = sql
             comando.ExecuteNonQuery()
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub

@@ -24,9 +24,8 @@ Partial Public Class DATABASE
 
 
         ' Everything up to and including the update is inside this Try. A failing statement (a
-        ' wrong table or column name, a closed connection, a value of the wrong type) ends the
-        ' call with no exception reaching the caller, and nothing tells the caller that the row
-        ' was left unchanged.
+        ' wrong table or column name, a closed connection, a value of the wrong type) is rethrown
+        ' from the Catch, so the caller learns that the row was left unchanged.
         Try
             Dim stringa_select As String = "select * from " & nometabella & ""
 
@@ -79,6 +78,7 @@ Partial Public Class DATABASE
             ' call and discarded.
             comando.ExecuteNonQuery()
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -104,8 +104,8 @@ Partial Public Class DATABASE
                            ByVal nomecolonna19 As String, ByVal PARAM_19 As Object, ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
 
 
-        ' Same Try as in modifica_18. Any failure is caught here, and the caller gets no sign that
-        ' the update did not happen.
+        ' Same Try as in modifica_18. Any failure is caught here and rethrown, so the caller learns
+        ' that the update did not happen.
         Try
             Dim stringa_select As String = "select * from " & nometabella & ""
 
@@ -154,6 +154,7 @@ Partial Public Class DATABASE
             ' matter. The count of changed rows is discarded.
             comando.ExecuteNonQuery()
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub

@@ -85,10 +85,11 @@ Partial Public Class DATABASE
             ' matched.
             comando.ExecuteNonQuery()
         Catch ex As Exception
-            ' Every failure, including a closed connection or a bad column name, ends here. No
-            ' exception reaches the caller; the user sees the full exception text, stack trace
-            ' included.
+            ' Every failure, including a closed connection or a bad column name, ends here. The user
+            ' sees the full exception text, stack trace included, and the exception then reaches
+            ' the caller.
             MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
 End Class

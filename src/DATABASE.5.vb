@@ -185,8 +185,8 @@ Partial Public Class DATABASE
 
         ' Add rows of codes. 
         Dim reader As SqlCeDataReader
-        ' Errors from the query or the read stop at the Catch below, so the caller gets no signal.
-        ' The list keeps whatever was added before the error.
+        ' Errors from the query or the read are rethrown by the Catch below. The list keeps
+        ' whatever was added before the error.
         Try
             comando = New SqlCeCommand("select " + nomecolonna_valore + " FROM " & nometabella & " order by " & nomecolonna_valore & " ASC", connessione)
             reader = comando.ExecuteReader()
@@ -199,6 +199,7 @@ Partial Public Class DATABASE
                 reader.Close()
             End Using
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub

@@ -11,7 +11,7 @@ Partial Public Class DATABASE
     ''' still pass the current values for the rest. Rows are matched where nomecolonna_where equals
     ''' nomeoggetto_uguaglianza. The connection held in connessione is never opened here, so it must
     ''' already be open, or the call fails and the failure ends up in the message box. Nothing is
-    ''' returned, and no exception leaves this method.
+    ''' returned, and the exception then leaves this method.
     ''' </summary>
     Public Sub modifica_173(ByVal nometabella As String, _
         ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, _
@@ -190,7 +190,7 @@ Partial Public Class DATABASE
         ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
         ' Every failure from building, binding or running the statement lands in the single Catch
         ' below. That includes a misspelled column, a type the engine cannot convert, or a closed
-        ' connection. The caller gets no sign of which happened, or that anything failed at all.
+        ' connection. After the box the exception is rethrown to the caller.
         Try
             Dim query As String = "select * from " & nometabella & ""
             ' A new command is built on every call, so its Parameters collection starts empty.
@@ -576,9 +576,9 @@ Partial Public Class DATABASE
             comando.ExecuteNonQuery()
         Catch ex As Exception
             ' The full exception text, including the stack trace, is shown in a modal box that
-            ' holds the calling thread until it is closed. After that the method returns normally,
-            ' as if the update had been done.
+            ' holds the calling thread until it is closed. After that the exception is rethrown.
             MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
 

@@ -778,11 +778,10 @@ Partial Public Class DATABASE
         Catch ex As Exception
 
             ' Any failure ends up here and is shown with its full text and stack trace, and it is
-            ' not rethrown. That includes an unknown table or column name, a malformed statement,
-            ' a closed connection, or a value the column cannot hold. The sub returns normally
-            ' once the box is closed, so code after the call runs whether or not the row was
-            ' written.
+            ' then rethrown. That includes an unknown table or column name, a malformed statement,
+            ' a closed connection, or a value the column cannot hold.
             MsgBox(ex.ToString)
+            Throw
 
         End Try
 

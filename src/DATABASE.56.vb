@@ -406,9 +406,8 @@ Partial Public Class DATABASE
     ByVal nomecolonna195 As String, _
     ByVal PARAM_195 As Object, _
     ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
-        ' Every failure, from building the command to running it, is caught below and only shown
-        ' in a message box. The caller gets no exception and no return value, so it cannot tell
-        ' whether the row changed.
+        ' Every failure, from building the command to running it, is caught below, shown in a
+        ' message box and rethrown to the caller.
         Try
             ' crea comando generico
             Dim str As String = "select * from " & nometabella & ""
@@ -646,10 +645,11 @@ Partial Public Class DATABASE
             ' same to the caller as one that matched a single row or many.
             comando.ExecuteNonQuery()
         Catch ex As Exception
-            ' The full exception text, including the stack trace, is shown to the user. Execution
-            ' then returns normally from the Sub. Any rows changed before a failure are not rolled
-            ' back here, because this method opens no transaction.
+            ' The full exception text, including the stack trace, is shown to the user, and the
+            ' exception is then rethrown. Any rows changed before a failure are not rolled back
+            ' here, because this method opens no transaction.
             MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
 #End Region

@@ -412,6 +412,7 @@ Partial Public Class DATABASE
         Catch ex As Exception
 
             MsgBox(ex.ToString)
+            Throw
 
         End Try
 

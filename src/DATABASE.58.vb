@@ -215,8 +215,8 @@ Partial Public Class DATABASE
         ' writing PARAM_n into nomecolonna n for n from 1 to 200. All 200 pairs are always
         ' written, because the statement has exactly 200 assignments and none can be left out. A
         ' caller that fills only some slots still has to supply a real column name and value for
-        ' every one of them. Errors of every kind are caught here and shown to the user rather
-        ' than passed back.
+        ' every one of them. Errors of every kind are caught here, shown to the user and then
+        ' passed back.
         Try
 
             Dim str1 = "select * from " + nometabella + ""
@@ -670,9 +670,9 @@ Partial Public Class DATABASE
         Catch ex As Exception
             ' ex.ToString includes the exception type, the message, the stack trace and any inner
             ' exceptions, so the box can be long. MsgBox is modal and waits until the user closes
-            ' it. After that the Sub returns normally and nothing is rethrown, so the caller
-            ' continues as it would after a successful update.
+            ' it. After that the exception is rethrown to the caller.
             MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
 

@@ -143,7 +143,7 @@ Partial Public Class DATABASE
                         ByVal nomecolonna131 As String, ByVal PARAM_131 As Object, _
                           ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
         ' Everything from building the command to running it sits inside this one block. Any
-        ' failure ends in the message box below, and no exception reaches the caller.
+        ' failure ends in the message box below, and is then rethrown to the caller.
         Try
             Dim str As String = "select * from " & nometabella & ""
             ' The command is stored in the class field comando rather than a local. Each call
@@ -445,11 +445,11 @@ Partial Public Class DATABASE
             comando.ExecuteNonQuery()
         Catch ex As Exception
             ' The full exception text, including the stack trace, goes to a modal box on the
-            ' calling thread, and the sub then returns normally. A parse error, an unknown column,
-            ' a type conversion failure or a closed connection all end here, and nothing tells the
-            ' caller that the row was left unchanged. The statement runs as a single command, so a
-            ' failure leaves none of the 131 columns changed.
+            ' calling thread, and the exception is then rethrown. A parse error, an unknown column,
+            ' a type conversion failure or a closed connection all end here. The statement runs as
+            ' a single command, so a failure leaves none of the 131 columns changed.
             MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
 End Class

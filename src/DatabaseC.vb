@@ -96,6 +96,7 @@ Partial Public Class DATABASE
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
 

@@ -22,8 +22,8 @@ Public Class RegoleTests
     <Fact>
     Sub Errore_catturato_lascia_la_tabella_com_era()
         Dim db = ConClienti()
-        db.modifica_2("clienti", "nome", "Verdi", "colonna_inesistente", "x", "ID", 1)
-        db.modifica_1("clienti", "nome", "Verdi", "colonna_inesistente", 1)
+        Assert.ThrowsAny(Of Exception)(Sub() db.modifica_2("clienti", "nome", "Verdi", "colonna_inesistente", "x", "ID", 1))
+        Assert.ThrowsAny(Of Exception)(Sub() db.modifica_1("clienti", "nome", "Verdi", "colonna_inesistente", 1))
         Assert.Equal("Rossi,Bianchi,Verdi", Righe(db.selezione("nome", "clienti"), "clienti", "nome"))
     End Sub
 End Class
