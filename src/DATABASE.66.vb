@@ -23,7 +23,7 @@ Partial Public Class DATABASE
         End If
 
         If stato_stato = Stato.tutti Then
-            comando = New SqlCeCommand("select " & nome_elenco_colonne & " FROM " & nometabella & " where " & where_perdate & " order by '" & colonna_orderby & "' DESC", connessione)
+            comando = New SqlCeCommand("select " & nome_elenco_colonne & " FROM " & nometabella & " where " & where_perdate & " order by " & colonna_orderby & " DESC", connessione)
             If stato_periodo = Periodo.da_a Then
                 comando.Parameters.AddWithValue("@data_da", "" & _Valore_data_DA)
                 comando.Parameters.AddWithValue("@data_a", "" & _Valore_data_A)
