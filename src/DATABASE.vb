@@ -221,8 +221,9 @@ Partial Public Class DATABASE
         Try
             If connessione.State = ConnectionState.Open Then connessione.Close()
         Catch ex As System.Data.SqlServerCe.SqlCeInvalidDatabaseFormatException
-            Dim engine As New SqlCeEngine("Data Source=" & nomefiledb_utente)
-            engine.Upgrade("Data Source=" & nomefiledb_utente)
+            Using engine As New SqlCeEngine("Data Source=" & nomefiledb_utente)
+                engine.Upgrade("Data Source=" & nomefiledb_utente)
+            End Using
             If connessione.State = ConnectionState.Open Then connessione.Close()
         End Try
     End Sub
