@@ -16,6 +16,7 @@ Partial Public Class DATABASE
 
         ' A new command starts with an empty parameter collection; reusing the previous one would
         ' keep the earlier @PARAM_ names and fail with duplicates.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(SQL, connessione)
 
 
@@ -85,6 +86,7 @@ Partial Public Class DATABASE
         Dim SQL As String = "select * from " & nometabella & ""
 
         ' A new command each call keeps parameters from earlier inserts out of this one.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(SQL, connessione)
 
 
@@ -148,6 +150,7 @@ Partial Public Class DATABASE
         Dim SQL As String = "select * from " & nometabella & ""
 
         ' A new command each call keeps parameters from earlier inserts out of this one.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(SQL, connessione)
 
 

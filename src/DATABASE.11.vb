@@ -16,6 +16,7 @@ Partial Public Class DATABASE
         ' A fresh command is made on every call, so parameters from an earlier insert never pile
         ' up in this one. The shared comando field afterwards holds this insert and its 42
         ' parameters. Other members of DATABASE that read the field see it.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(primaSelezione, connessione)
 
         ' Table and column names are spliced into the text as given, while every value goes
@@ -86,6 +87,7 @@ Partial Public Class DATABASE
         Dim primaSelezione As String = "select * from " & nometabella & ""
         ' A new command per call keeps earlier parameters out. comando afterwards holds this
         ' insert for any other member using the field.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(primaSelezione, connessione)
 
         ' Produces "insert into T (c1, …, c43) values (@PARAM_1, …, @PARAM_43)". A column count
@@ -149,6 +151,7 @@ Partial Public Class DATABASE
         Dim primaSelezione As String = "select * from " & nometabella & ""
         ' A new command per call keeps earlier parameters out. comando afterwards holds this
         ' insert for any other member using the field.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(primaSelezione, connessione)
 
         ' Produces "insert into T (c1, …, c44) values (@PARAM_1, …, @PARAM_44)". A column count

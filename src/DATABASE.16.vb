@@ -16,6 +16,7 @@ Partial Public Class DATABASE
         ' A new command starts with an empty Parameters collection. The names @PARAM_1 to
         ' @PARAM_65 are added again below, so a fresh object per call keeps them from piling
         ' up across calls.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(tabella, connessione)
 
         'inserisco nella tabella
@@ -186,6 +187,7 @@ Partial Public Class DATABASE
         Dim tabella As String = "select * from " & nometabella & ""
         ' A fresh command gives an empty Parameters collection, so @PARAM_1 to @PARAM_70 are
         ' each added only once per call.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(tabella, connessione)
 
         'inserisco nella tabella

@@ -14,6 +14,7 @@ Partial Public Class DATABASE
         ' A new command on each call starts with an empty Parameters collection, so values from an
         ' earlier insert never carry over. connessione must already be assigned and open, because
         ' this method does not open it and ExecuteNonQuery needs an open connection.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(str, connessione)
         ' Only the values are bound. The table name and the column list go into the text as given,
         ' so they must be valid names in this database. The list must name exactly 73 columns, in
@@ -113,6 +114,7 @@ Partial Public Class DATABASE
     Public Sub Inserisci_77(ByVal nometabella As String, ByVal nomeelencocolonne As String, ByVal PARAM_1 As Object, ByVal PARAM_2 As Object, ByVal PARAM_3 As Object, ByVal PARAM_4 As Object, ByVal PARAM_5 As Object, ByVal PARAM_6 As Object, ByVal PARAM_7 As Object, ByVal PARAM_8 As Object, ByVal PARAM_9 As Object, ByVal PARAM_10 As Object, ByVal PARAM_11 As Object, ByVal PARAM_12 As Object, ByVal PARAM_13 As Object, ByVal PARAM_14 As Object, ByVal PARAM_15 As Object, ByVal PARAM_16 As Object, ByVal PARAM_17 As Object, ByVal PARAM_18 As Object, ByVal PARAM_19 As Object, ByVal PARAM_20 As Object, ByVal PARAM_21 As Object, ByVal PARAM_22 As Object, ByVal PARAM_23 As Object, ByVal PARAM_24 As Object, ByVal PARAM_25 As Object, ByVal PARAM_26 As Object, ByVal PARAM_27 As Object, ByVal PARAM_28 As Object, ByVal PARAM_29 As Object, ByVal PARAM_30 As Object, ByVal PARAM_31 As Object, ByVal PARAM_32 As Object, ByVal PARAM_33 As Object, ByVal PARAM_34 As Object, ByVal PARAM_35 As Object, ByVal PARAM_36 As Object, ByVal PARAM_37 As Object, ByVal PARAM_38 As Object, ByVal PARAM_39 As Object, ByVal PARAM_40 As Object, ByVal PARAM_41 As Object, ByVal PARAM_42 As Object, ByVal PARAM_43 As Object, ByVal PARAM_44 As Object, ByVal PARAM_45 As Object, ByVal PARAM_46 As Object, ByVal PARAM_47 As Object, ByVal PARAM_48 As Object, ByVal PARAM_49 As Object, ByVal PARAM_50 As Object, ByVal PARAM_51 As Object, ByVal PARAM_52 As Object, ByVal PARAM_53 As Object, ByVal PARAM_54 As Object, ByVal PARAM_55 As Object, ByVal PARAM_56 As Object, ByVal PARAM_57 As Object, ByVal PARAM_58 As Object, ByVal PARAM_59 As Object, ByVal PARAM_60 As Object, ByVal PARAM_61 As Object, ByVal PARAM_62 As Object, ByVal PARAM_63 As Object, ByVal PARAM_64 As Object, ByVal PARAM_65 As Object, ByVal PARAM_66 As Object, ByVal PARAM_67 As Object, ByVal PARAM_68 As Object, ByVal PARAM_69 As Object, ByVal PARAM_70 As Object, ByVal PARAM_71 As Object, ByVal PARAM_72 As Object, ByVal PARAM_73 As Object, ByVal PARAM_74 As Object, ByVal PARAM_75 As Object, ByVal PARAM_76 As Object, ByVal PARAM_77 As Object)
         Dim str As String = "select * from " & nometabella & ""
 
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(str, connessione)
         ' As in Inserisci_73, the table and column names go into the text as given. The list must
         ' hold 77 names, in the order of the values.

@@ -29,6 +29,7 @@ Partial Public Class DATABASE
         ' The command uses the shared connessione, which this sub neither opens nor closes. It
         ' must already be open, otherwise ExecuteNonQuery throws. Every call puts a new command in
         ' comando, so afterwards the field holds this insert and its eighty parameters.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(comando1, connessione)
         Dim stringa As String = "insert into " & nometabella & " (" & nomeelencocolonne & ") values (" _
                 & "@PARAM_1, @PARAM_2, @PARAM_3, @PARAM_4, @PARAM_5, @PARAM_6, @PARAM_7, @PARAM_8, @PARAM_9, @PARAM_10, @PARAM_11, @PARAM_12, @PARAM_13, @PARAM_14, @PARAM_15, @PARAM_16, @PARAM_17, @PARAM_18, @PARAM_19, @PARAM_20, " _

@@ -12,6 +12,7 @@ Partial Public Class DATABASE
         Dim query As String = "select * from " + nometabella + ""
         ' A new command on each call starts with an empty Parameters collection. Reusing the old
         ' one would add a second @PARAM_1 and the rest on top of the first set.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(query, connessione)
         ' The table name and column list are joined into the text as written, not passed as
         ' parameters. They must already be valid identifiers for this database. Values are matched

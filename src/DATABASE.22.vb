@@ -18,6 +18,7 @@ Partial Public Class DATABASE
         sql = "select * from " & nometabella & ""
         ' A new command is built on every call, so parameters from earlier calls never carry over
         ' into this one.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(sql, connessione)
         ' The table and column names are joined into the SQL text as written. Only the values
         ' travel as parameters. For example, a three-column version would read: insert into T (A,

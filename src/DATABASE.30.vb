@@ -15,6 +15,7 @@ Partial Public Class DATABASE
         ' no values from an earlier insert can carry into this one. comando is a class field.
         ' After the call it still holds this insert and its 206 parameters until the next call
         ' replaces it.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(sql, connessione)
         Dim sqlinsert As String
         ' The placeholder order is the only link between values and columns. The first name in

@@ -60,6 +60,7 @@ Partial Public Class DATABASE
         ' parameters below therefore go into a new, empty collection, and none are left over from
         ' an earlier insert. Since the field is shared, two inserts on the same instance must not
         ' run at the same time, or one would replace the other's command while it is being filled.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlServerCe.SqlCeCommand(Str_Coman, connessione)
         Dim Str_Insert As String
         ' The VALUES list has exactly 218 placeholders, one for each method argument. If the

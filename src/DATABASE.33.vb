@@ -10,6 +10,7 @@ Partial Public Class DATABASE
     Public Sub modifica_tutto(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object)
         'qui non si mette la WHERE
         Dim squery As String = "select * from " + nometabella + ""
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(squery, connessione)
         ' Table and column names are joined into the SQL text as given, and only the value travels
         ' as a parameter, so names must match the table exactly. For example ("T", "a", 1) runs
@@ -31,6 +32,7 @@ Partial Public Class DATABASE
         Try
 
             Dim squery As String = "select * from " + nometabella + ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(squery, connessione)
             ' SQL equality never matches NULL, so rows whose where column is NULL are never
             ' updated, even when nomeoggetto_uguaglianza is DBNull.Value.
@@ -56,6 +58,7 @@ Partial Public Class DATABASE
         Try
 
             Dim squery As String = "select * from " + nometabella + ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(squery, connessione)
             Dim sql As String = "update " + nometabella + " set " + nomecolonna1 + " = @PARAM_1"
             comando.Parameters.AddWithValue("@PARAM_1", PARAM_1)
@@ -73,6 +76,7 @@ Partial Public Class DATABASE
     Public Sub modifica_1_senza_where(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As String)
         'qui non si mette la WHERE
         Dim squery As String = "select * from " + nometabella + ""
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(squery, connessione)
         Dim sql As String = "update " + nometabella + " set " + nomecolonna1 + " = @PARAM_1"
         comando.Parameters.AddWithValue("@PARAM_1", PARAM_1)
@@ -83,6 +87,7 @@ Partial Public Class DATABASE
         Try
 
             Dim squery As String = "select * from " + nometabella + ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(squery, connessione)
             ' Each assignment ends with a comma except the last, so the SET list stays valid. A
             ' new column needs its own comma and placeholder.
@@ -105,6 +110,7 @@ Partial Public Class DATABASE
         Try
 
             Dim squery As String = "select * from " + nometabella + ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(squery, connessione)
             Dim sql As String = "update " + nometabella + " set " + nomecolonna1 + " = @PARAM_1," + nomecolonna2 + " = @PARAM_2," + nomecolonna3 + " = @PARAM_3 where " + nomecolonna_where + " = @PARAM_WHERE"
             comando.Parameters.AddWithValue("@PARAM_WHERE", nomeoggetto_uguaglianza)
@@ -126,6 +132,7 @@ Partial Public Class DATABASE
         Try
 
             Dim squery As String = "select * from " + nometabella + ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(squery, connessione)
             Dim sql As String = "update " + nometabella + " set " + nomecolonna1 + " = @PARAM_1," + nomecolonna2 + " = @PARAM_2," + nomecolonna3 + " = @PARAM_3," + nomecolonna4 + " = @PARAM_4 where " + nomecolonna_where + " = @PARAM_WHERE"
             comando.Parameters.AddWithValue("@PARAM_WHERE", nomeoggetto_uguaglianza)
@@ -147,6 +154,7 @@ Partial Public Class DATABASE
         Try
 
             Dim squery As String = "select * from " + nometabella + ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(squery, connessione)
             Dim sql As String = "update " + nometabella + " set " + nomecolonna1 + " = @PARAM_1," + nomecolonna2 + " = @PARAM_2," + nomecolonna3 + " = @PARAM_3," + nomecolonna4 + " = @PARAM_4," + nomecolonna5 + " = @PARAM_5 where " + nomecolonna_where + " = @PARAM_WHERE"
             comando.Parameters.AddWithValue("@PARAM_WHERE", nomeoggetto_uguaglianza)
@@ -168,6 +176,7 @@ Partial Public Class DATABASE
     ''' </summary>
     Public Sub modifica_6(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, ByVal nomecolonna2 As String, ByVal PARAM_2 As Object, ByVal nomecolonna3 As String, ByVal PARAM_3 As Object, ByVal nomecolonna4 As String, ByVal PARAM_4 As Object, ByVal nomecolonna5 As String, ByVal PARAM_5 As Object, ByVal nomecolonna6 As String, ByVal PARAM_6 As Object, ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
         Dim squery As String = "select * from " + nometabella + ""
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(squery, connessione)
         Dim sql As String = "update " + nometabella + " set " + nomecolonna1 + " = @PARAM_1," + nomecolonna2 + " = @PARAM_2," + nomecolonna3 + " = @PARAM_3," + nomecolonna4 + " = @PARAM_4," + nomecolonna5 + " = @PARAM_5," + nomecolonna6 + " = @PARAM_6 where " + nomecolonna_where + " = @PARAM_WHERE"
         comando.Parameters.AddWithValue("@PARAM_WHERE", nomeoggetto_uguaglianza)
@@ -187,6 +196,7 @@ Partial Public Class DATABASE
         Try
 
             Dim squery As String = "select * from " + nometabella + ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(squery, connessione)
             Dim sql As String = "update " + nometabella + " set " + nomecolonna1 + " = @PARAM_1," + nomecolonna2 + " = @PARAM_2," + nomecolonna3 + " = @PARAM_3," + nomecolonna4 + " = @PARAM_4," + nomecolonna5 + " = @PARAM_5," + nomecolonna6 + " = @PARAM_6," + nomecolonna7 + " = @PARAM_7 where " + nomecolonna_where + " = @PARAM_WHERE"
             comando.Parameters.AddWithValue("@PARAM_WHERE", nomeoggetto_uguaglianza)
@@ -209,6 +219,7 @@ Partial Public Class DATABASE
     ''' </summary>
     Public Sub modifica_8(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, ByVal nomecolonna2 As String, ByVal PARAM_2 As Object, ByVal nomecolonna3 As String, ByVal PARAM_3 As Object, ByVal nomecolonna4 As String, ByVal PARAM_4 As Object, ByVal nomecolonna5 As String, ByVal PARAM_5 As Object, ByVal nomecolonna6 As String, ByVal PARAM_6 As Object, ByVal nomecolonna7 As String, ByVal PARAM_7 As Object, ByVal nomecolonna8 As String, ByVal PARAM_8 As Object, ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
         Dim squery As String = "select * from " + nometabella + ""
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(squery, connessione)
         Dim sql As String = "update " + nometabella + " set " + nomecolonna1 + " = @PARAM_1," + nomecolonna2 + " = @PARAM_2," + nomecolonna3 + " = @PARAM_3," + nomecolonna4 + " = @PARAM_4," + nomecolonna5 + " = @PARAM_5," + nomecolonna6 + " = @PARAM_6," + nomecolonna7 + " = @PARAM_7," + nomecolonna8 + " = @PARAM_8 where " + nomecolonna_where + " = @PARAM_WHERE"
         comando.Parameters.AddWithValue("@PARAM_WHERE", nomeoggetto_uguaglianza)
@@ -228,6 +239,7 @@ Partial Public Class DATABASE
     ''' </summary>
     Public Sub modifica_9(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, ByVal nomecolonna2 As String, ByVal PARAM_2 As Object, ByVal nomecolonna3 As String, ByVal PARAM_3 As Object, ByVal nomecolonna4 As String, ByVal PARAM_4 As Object, ByVal nomecolonna5 As String, ByVal PARAM_5 As Object, ByVal nomecolonna6 As String, ByVal PARAM_6 As Object, ByVal nomecolonna7 As String, ByVal PARAM_7 As Object, ByVal nomecolonna8 As String, ByVal PARAM_8 As Object, ByVal nomecolonna9 As String, ByVal PARAM_9 As Object, ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
         Dim squery As String = "select * from " + nometabella + ""
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(squery, connessione)
         Dim sql As String = "update " + nometabella + " set " + nomecolonna1 + " = @PARAM_1," + nomecolonna2 + " = @PARAM_2," + nomecolonna3 + " = @PARAM_3," + nomecolonna4 + " = @PARAM_4," + nomecolonna5 + " = @PARAM_5," + nomecolonna6 + " = @PARAM_6," + nomecolonna7 + " = @PARAM_7," + nomecolonna8 + " = @PARAM_8," + nomecolonna9 + " = @PARAM_9 where " + nomecolonna_where + " = @PARAM_WHERE"
         comando.Parameters.AddWithValue("@PARAM_WHERE", nomeoggetto_uguaglianza)
@@ -250,6 +262,7 @@ Partial Public Class DATABASE
         Try
 
             Dim squery As String = "select * from " + nometabella + ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(squery, connessione)
             ' @PARAM_1 and @PARAM_10 are distinct names. Each is added exactly once below, so each
             ' placeholder gets its own value.
@@ -280,6 +293,7 @@ Partial Public Class DATABASE
         Try
 
             Dim squery As String = "select * from " + nometabella + ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(squery, connessione)
             ' Repeating a column name in the SET list makes the statement fail. The row is then
             ' left unchanged and the Catch passes the error on.

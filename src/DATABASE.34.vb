@@ -12,6 +12,7 @@ Partial Public Class DATABASE
             Dim strsql2 As String = "select * from " & nometabella & ""
             ' Building a new command here means the parameter collection starts empty. Names such
             ' as @PARAM_1 from an earlier call therefore cannot clash with the ones added below.
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(strsql2, connessione)
             ' The table and column names are spliced in as text, so each must be a valid
             ' identifier exactly as written. Only the values travel as parameters. For example,
@@ -49,6 +50,7 @@ Partial Public Class DATABASE
     Public Sub modifica_13(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, ByVal nomecolonna2 As String, ByVal PARAM_2 As Object, ByVal nomecolonna3 As String, ByVal PARAM_3 As Object, ByVal nomecolonna4 As String, ByVal PARAM_4 As Object, ByVal nomecolonna5 As String, ByVal PARAM_5 As Object, ByVal nomecolonna6 As String, ByVal PARAM_6 As Object, ByVal nomecolonna7 As String, ByVal PARAM_7 As Object, ByVal nomecolonna8 As String, ByVal PARAM_8 As Object, ByVal nomecolonna9 As String, ByVal PARAM_9 As Object, ByVal nomecolonna10 As String, ByVal PARAM_10 As Object, ByVal nomecolonna11 As String, ByVal PARAM_11 As Object, ByVal nomecolonna12 As String, ByVal PARAM_12 As Object, ByVal nomecolonna13 As String, ByVal PARAM_13 As Object, ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
         Try
             Dim strsql2 As String = "select * from " & nometabella & ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(strsql2, connessione)
             ' Placeholders run from @PARAM_1 to @PARAM_13 in the same order as the column
             ' arguments, so moving an argument moves which column gets which value.
@@ -80,6 +82,7 @@ Partial Public Class DATABASE
     Public Sub modifica_14(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, ByVal nomecolonna2 As String, ByVal PARAM_2 As Object, ByVal nomecolonna3 As String, ByVal PARAM_3 As Object, ByVal nomecolonna4 As String, ByVal PARAM_4 As Object, ByVal nomecolonna5 As String, ByVal PARAM_5 As Object, ByVal nomecolonna6 As String, ByVal PARAM_6 As Object, ByVal nomecolonna7 As String, ByVal PARAM_7 As Object, ByVal nomecolonna8 As String, ByVal PARAM_8 As Object, ByVal nomecolonna9 As String, ByVal PARAM_9 As Object, ByVal nomecolonna10 As String, ByVal PARAM_10 As Object, ByVal nomecolonna11 As String, ByVal PARAM_11 As Object, ByVal nomecolonna12 As String, ByVal PARAM_12 As Object, ByVal nomecolonna13 As String, ByVal PARAM_13 As Object, ByVal nomecolonna14 As String, ByVal PARAM_14 As Object, ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
         Try
             Dim strsql2 As String = "select * from " & nometabella & ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(strsql2, connessione)
             Dim strsql As String = "update " & nometabella & " set " & nomecolonna1 & " = @PARAM_1," & nomecolonna2 & " = @PARAM_2," & nomecolonna3 & " = @PARAM_3," & nomecolonna4 & " = @PARAM_4," & nomecolonna5 & " = @PARAM_5," & nomecolonna6 & " = @PARAM_6," & nomecolonna7 & " = @PARAM_7," & nomecolonna8 & " = @PARAM_8," & nomecolonna9 & " = @PARAM_9," & nomecolonna10 & " = @PARAM_10," & nomecolonna11 & " = @PARAM_11," & nomecolonna12 & " = @PARAM_12," & nomecolonna13 & " = @PARAM_13," & nomecolonna14 & " = @PARAM_14 where " & nomecolonna_where & " = @PARAM_WHERE"
             comando.Parameters.AddWithValue("@PARAM_WHERE", nomeoggetto_uguaglianza)
@@ -110,6 +113,7 @@ Partial Public Class DATABASE
     Public Sub modifica_15(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, ByVal nomecolonna2 As String, ByVal PARAM_2 As Object, ByVal nomecolonna3 As String, ByVal PARAM_3 As Object, ByVal nomecolonna4 As String, ByVal PARAM_4 As Object, ByVal nomecolonna5 As String, ByVal PARAM_5 As Object, ByVal nomecolonna6 As String, ByVal PARAM_6 As Object, ByVal nomecolonna7 As String, ByVal PARAM_7 As Object, ByVal nomecolonna8 As String, ByVal PARAM_8 As Object, ByVal nomecolonna9 As String, ByVal PARAM_9 As Object, ByVal nomecolonna10 As String, ByVal PARAM_10 As Object, ByVal nomecolonna11 As String, ByVal PARAM_11 As Object, ByVal nomecolonna12 As String, ByVal PARAM_12 As Object, ByVal nomecolonna13 As String, ByVal PARAM_13 As Object, ByVal nomecolonna14 As String, ByVal PARAM_14 As Object, ByVal nomecolonna15 As String, ByVal PARAM_15 As Object, ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
         Try
             Dim strsql2 As String = "select * from " & nometabella & ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(strsql2, connessione)
             Dim strsql As String = "update " & nometabella & " set " & nomecolonna1 & " = @PARAM_1," & nomecolonna2 & " = @PARAM_2," & nomecolonna3 & " = @PARAM_3," & nomecolonna4 & " = @PARAM_4," & nomecolonna5 & " = @PARAM_5," & nomecolonna6 & " = @PARAM_6," & nomecolonna7 & " = @PARAM_7," & nomecolonna8 & " = @PARAM_8," & nomecolonna9 & " = @PARAM_9," & nomecolonna10 & " = @PARAM_10," & nomecolonna11 & " = @PARAM_11," & nomecolonna12 & " = @PARAM_12," & nomecolonna13 & " = @PARAM_13," & nomecolonna14 & " = @PARAM_14," & nomecolonna15 & " = @PARAM_15 where " & nomecolonna_where & " = @PARAM_WHERE"
             comando.Parameters.AddWithValue("@PARAM_WHERE", nomeoggetto_uguaglianza)
@@ -144,6 +148,7 @@ Partial Public Class DATABASE
         Dim strsql2 As String = "select * from " & nometabella & ""
         ' As in the other methods, the new command starts with no parameters. A failure below
         ' still leaves comando pointing at this partly built command.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(strsql2, connessione)
         Dim strsql As String = "update " & nometabella & " set " & nomecolonna1 & " = @PARAM_1," & nomecolonna2 & " = @PARAM_2," & nomecolonna3 & " = @PARAM_3," & nomecolonna4 & " = @PARAM_4," & nomecolonna5 & " = @PARAM_5," & nomecolonna6 & " = @PARAM_6," & nomecolonna7 & " = @PARAM_7," & nomecolonna8 & " = @PARAM_8," & nomecolonna9 & " = @PARAM_9," & nomecolonna10 & " = @PARAM_10," & nomecolonna11 & " = @PARAM_11," & nomecolonna12 & " = @PARAM_12," & nomecolonna13 & " = @PARAM_13," & nomecolonna14 & " = @PARAM_14," & nomecolonna15 & " = @PARAM_15," & nomecolonna16 & " = @PARAM_16 where " & nomecolonna_where & " = @PARAM_WHERE"
         comando.Parameters.AddWithValue("@PARAM_WHERE", nomeoggetto_uguaglianza)
@@ -175,6 +180,7 @@ Partial Public Class DATABASE
     Public Sub modifica_17(ByVal nometabella As String, ByVal nomecolonna1 As String, ByVal PARAM_1 As Object, ByVal nomecolonna2 As String, ByVal PARAM_2 As Object, ByVal nomecolonna3 As String, ByVal PARAM_3 As Object, ByVal nomecolonna4 As String, ByVal PARAM_4 As Object, ByVal nomecolonna5 As String, ByVal PARAM_5 As Object, ByVal nomecolonna6 As String, ByVal PARAM_6 As Object, ByVal nomecolonna7 As String, ByVal PARAM_7 As Object, ByVal nomecolonna8 As String, ByVal PARAM_8 As Object, ByVal nomecolonna9 As String, ByVal PARAM_9 As Object, ByVal nomecolonna10 As String, ByVal PARAM_10 As Object, ByVal nomecolonna11 As String, ByVal PARAM_11 As Object, ByVal nomecolonna12 As String, ByVal PARAM_12 As Object, ByVal nomecolonna13 As String, ByVal PARAM_13 As Object, ByVal nomecolonna14 As String, ByVal PARAM_14 As Object, ByVal nomecolonna15 As String, ByVal PARAM_15 As Object, ByVal nomecolonna16 As String, ByVal PARAM_16 As Object, ByVal nomecolonna17 As String, ByVal PARAM_17 As Object, ByVal nomecolonna_where As String, ByVal nomeoggetto_uguaglianza As Object)
         Try
             Dim strsql2 As String = "select * from " & nometabella & ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(strsql2, connessione)
             ' Seventeen assignments are separated by commas with no spaces. The where clause
             ' always compares a single column, so a key spanning several columns cannot be

@@ -31,6 +31,7 @@ Partial Public Class DATABASE
 
             ' A new command on each call starts with an empty parameter collection. Reusing the
             ' previous command would keep the parameters of the earlier call next to the new ones.
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(stringa_select, connessione)
 
             'dichiaro stringa dove conterrà l'istruzione di inserimento.
@@ -110,6 +111,7 @@ Partial Public Class DATABASE
             Dim stringa_select As String = "select * from " & nometabella & ""
 
             ' A new command per call keeps the parameters of an earlier call out of this one.
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(stringa_select, connessione)
 
             'dichiaro stringa dove conterrà l'istruzione di inserimento.
@@ -187,6 +189,7 @@ Partial Public Class DATABASE
 
         ' A new command per call starts with no parameters, so none are left over from a previous
         ' call.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(stringa_select, connessione)
 
         'dichiaro stringa dove conterrà l'istruzione di inserimento.
@@ -262,6 +265,7 @@ Partial Public Class DATABASE
 
         ' A new command per call starts with no parameters, so none are left over from a previous
         ' call.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(stringa_select, connessione)
 
         'dichiaro stringa dove conterrà l'istruzione di inserimento.
@@ -338,6 +342,7 @@ Partial Public Class DATABASE
 
         ' A new command per call starts with no parameters, so none are left over from a previous
         ' call.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(stringa_select, connessione)
 
         'dichiaro stringa dove conterrà l'istruzione di inserimento.

@@ -16,6 +16,7 @@ Partial Public Class DATABASE
         ' A fresh command starts with an empty Parameters collection, so values from an earlier
         ' call never carry into this one. Its starting text is overwritten by the CommandText
         ' assignment below before anything executes.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(query, connessione)
 
         ' Table and column names go into the text as given, so each must be a valid name in that
@@ -86,6 +87,7 @@ Partial Public Class DATABASE
 
         ' As in modifica_32, a new command with empty parameters; its text is replaced before
         ' execution.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(query, connessione)
 
         ' Same layout as modifica_32 with columns 33 and 34 added; the last pair has no trailing
@@ -150,6 +152,7 @@ Partial Public Class DATABASE
 
         ' As in modifica_32, a new command with empty parameters; its text is replaced before
         ' execution.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(query, connessione)
 
         ' Same layout as modifica_34 with column 35 added; the last pair has no trailing comma

@@ -27,6 +27,7 @@ Partial Public Class DATABASE
             ' Reusing the command from an earlier call would carry over the @PARAM names already
             ' added. The command uses the shared connection, which must already be open when
             ' ExecuteNonQuery runs.
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(stringasql, connessione)
 
 
@@ -112,6 +113,7 @@ Partial Public Class DATABASE
             ' A new command is built on every call, so no @PARAM entries from an earlier call stay
             ' in the collection. The shared connection must be open before ExecuteNonQuery,
             ' otherwise the error ends up in the message box below.
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(stringasql, connessione)
 
 

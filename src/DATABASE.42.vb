@@ -27,6 +27,7 @@ Partial Public Class DATABASE
         ' Reusing the previous comando would add a second @PARAM_1 and so on to the parameters
         ' left from the last call. The command runs on connessione, which must be open before
         ' ExecuteNonQuery is reached.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(comandiniziale, connessione)
 
         ' Only the values travel as parameters; the table and column names are joined into the
@@ -121,6 +122,7 @@ Partial Public Class DATABASE
 
         ' The new command starts with an empty parameter collection, so parameters from an earlier
         ' call are not carried over. connessione must be open before the statement runs.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(comandiniziale, connessione)
 
         ' The text is built the same way as in modifica_44, with names joined as given and

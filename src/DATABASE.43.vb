@@ -14,6 +14,7 @@ Partial Public Class DATABASE
             ' Each call builds a new command, so the parameter collection starts empty. Reusing
             ' the previous command would leave the last call's parameters bound next to the new
             ' ones.
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(Clw, connessione)
             ' Table and column names go into the SQL text as given, because parameters can carry
             ' only values, not identifiers. Each name must exist in the table. With table T,
@@ -99,6 +100,7 @@ Partial Public Class DATABASE
         Try
 
             Dim Clw As String = "select * from " & nometabella & ""
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(Clw, connessione)
             ' The 48th assignment follows @PARAM_47 after a comma. The WHERE clause and its
             ' parameter are the same as in modifica_47.

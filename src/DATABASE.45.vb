@@ -12,6 +12,7 @@ Partial Public Class DATABASE
         ' A new command is built on every call, so its parameter list starts empty and the names
         ' added below never meet those of an earlier call. The shared field is overwritten and
         ' still points at this command after the method returns.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(query, connessione)
         Dim query1 As String
         ' Table and column names cannot be passed as parameters, so they go into the text exactly

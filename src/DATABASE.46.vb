@@ -9,6 +9,7 @@ Partial Public Class DATABASE
         ' nomeoggetto_uguaglianza. Each nomecolonnaN gets PARAM_N, and the index number is what
         ' ties a name to its value.
         Dim query As String = "select * from " & nometabella & ""
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(query, connessione)
         ' Only the values travel as parameters. The table and column names become part of the
         ' statement text, so they must be exact names from the table. For example, with table T,

@@ -16,6 +16,7 @@ Partial Public Class DATABASE
             ' A new command is built on every call, so its Parameters collection starts empty.
             ' Reusing an earlier command would keep the previous call's @PARAM_ names and fail
             ' with duplicates.
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(strsql, connessione)
             ' Table and column names are spliced in as plain text because SQL does not accept
             ' identifiers as parameters. They must already be valid names, with any brackets the

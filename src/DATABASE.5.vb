@@ -519,6 +519,7 @@ Partial Public Class DATABASE
 
     Public Sub Inserisci_1(ByVal nometabella As String, ByVal nomeelencocolonne As String, ByVal PARAM_1 As Object)
         Dim strSQL As String = "select * from " & nometabella & ""
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(strSQL, connessione)
         Dim sqlins As String
         sqlins = "insert into " & nometabella & " (" & nomeelencocolonne & ") values (@PARAM_1)"
@@ -534,6 +535,7 @@ Partial Public Class DATABASE
     End Sub
     Public Sub Inserisci_2(ByVal nometabella As String, ByVal nomeelencocolonne As String, ByVal PARAM_1 As Object, ByVal PARAM_2 As Object)
         Dim strSQL As String = "select * from " & nometabella & ""
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(strSQL, connessione)
         Dim sqlins As String
         sqlins = "insert into " & nometabella & " (" & nomeelencocolonne & ") values (@PARAM_1, @PARAM_2)"
@@ -556,6 +558,7 @@ Partial Public Class DATABASE
     End Sub
     Public Sub Inserisci_4(ByVal nometabella As String, ByVal nomeelencocolonne As String, ByVal PARAM_1 As Object, ByVal PARAM_2 As Object, ByVal PARAM_3 As Object, ByVal PARAM_4 As Object)
         Dim strSQL As String = "select * from " & nometabella & ""
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(strSQL, connessione)
         Dim sqlins As String
         sqlins = "insert into " & nometabella & " (" & nomeelencocolonne & ") values (@PARAM_1, @PARAM_2, @PARAM_3, @PARAM_4)"
@@ -571,6 +574,7 @@ Partial Public Class DATABASE
     ''' </summary>
     Public Sub Inserisci_5(ByVal nometabella As String, ByVal nomeelencocolonne As String, ByVal PARAM_1 As Object, ByVal PARAM_2 As Object, ByVal PARAM_3 As Object, ByVal PARAM_4 As Object, ByVal PARAM_5 As Object)
         Dim strSQL As String = "select * from " & nometabella & ""
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(strSQL, connessione)
         Dim sqlins As String
         sqlins = "insert into " & nometabella & " (" & nomeelencocolonne & ") values (@PARAM_1, @PARAM_2, @PARAM_3, @PARAM_4, @PARAM_5)"
@@ -584,6 +588,7 @@ Partial Public Class DATABASE
     End Sub
     Public Sub Inserisci_6(ByVal nometabella As String, ByVal nomeelencocolonne As String, ByVal PARAM_1 As Object, ByVal PARAM_2 As Object, ByVal PARAM_3 As Object, ByVal PARAM_4 As Object, ByVal PARAM_5 As Object, ByVal PARAM_6 As Object)
         Dim strSQL As String = "select * from " & nometabella & ""
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(strSQL, connessione)
         Dim sqlins As String
         sqlins = "insert into " & nometabella & " (" & nomeelencocolonne & ") values (@PARAM_1, @PARAM_2, @PARAM_3, @PARAM_4, @PARAM_5, @PARAM_6)"
@@ -598,6 +603,7 @@ Partial Public Class DATABASE
     End Sub
     Public Sub Inserisci_7(ByVal nometabella As String, ByVal nomeelencocolonne As String, ByVal PARAM_1 As Object, ByVal PARAM_2 As Object, ByVal PARAM_3 As Object, ByVal PARAM_4 As Object, ByVal PARAM_5 As Object, ByVal PARAM_6 As Object, ByVal PARAM_7 As Object)
         Dim strSQL As String = "select * from " & nometabella & ""
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(strSQL, connessione)
         Dim sqlins As String
         sqlins = "insert into " & nometabella & " (" & nomeelencocolonne & ") values (@PARAM_1, @PARAM_2, @PARAM_3, @PARAM_4, @PARAM_5, @PARAM_6, @PARAM_7)"

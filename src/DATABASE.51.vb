@@ -18,6 +18,7 @@ Partial Public Class DATABASE
             ' A new command is built on each call, so parameters bound by an earlier call through
             ' the shared comando field never carry over. The shared connessione must already be
             ' open, because ExecuteNonQuery throws on a closed connection.
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(querySelezione, connessione)
             Dim queryModifica As String
             ' Names are pasted in exactly as given, so any name that needs brackets must arrive

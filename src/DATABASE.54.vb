@@ -196,6 +196,7 @@ Partial Public Class DATABASE
             ' A new command is built on every call, so its Parameters collection starts empty.
             ' Reusing one command across calls would keep the previous call's @PARAM_ entries, and
             ' adding the same names again would leave duplicates in the collection.
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(query, connessione)
             ' Table and column names cannot be bound as parameters, so they are joined into the
             ' text as given. Each one must be spelled exactly as the column exists in the table,

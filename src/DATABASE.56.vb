@@ -415,6 +415,7 @@ Partial Public Class DATABASE
             ' dropped. The select text is never run: it is swapped for the update text below
             ' before execution. The parameters added next stay on the command when CommandText
             ' changes.
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(str, connessione)
 
             ' Builds the SET list as "name = @PARAM_N" pairs in order from 1 to 195, followed by

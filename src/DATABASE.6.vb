@@ -17,6 +17,7 @@ Partial Public Class DATABASE
         ' A new command is built on each call, so parameters from an earlier insert are not
         ' carried into this one. Adding @PARAM names again to a command that already holds them
         ' would duplicate them.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(q, connessione)
 
         ' The table name and column list go into the SQL text exactly as passed, not as
@@ -54,6 +55,7 @@ Partial Public Class DATABASE
 
         q = "select * from " + nometabella + ""
 
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(q, connessione)
 
         ' Each placeholder is bound by its full name, so @PARAM_1 and @PARAM_10 in the longer
@@ -83,6 +85,7 @@ Partial Public Class DATABASE
 
         q = "select * from " + nometabella + ""
 
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(q, connessione)
 
         query = "insert into " + nometabella + " (" + nomeelencocolonne + ") values (@PARAM_1, @PARAM_2, @PARAM_3, @PARAM_4, @PARAM_5, @PARAM_6, @PARAM_7, @PARAM_8, @PARAM_9, @PARAM_10)"
@@ -112,6 +115,7 @@ Partial Public Class DATABASE
 
         q = "select * from " + nometabella + ""
 
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(q, connessione)
 
         query = "insert into " + nometabella + " (" + nomeelencocolonne + ") values (@PARAM_1, @PARAM_2, @PARAM_3, @PARAM_4, @PARAM_5, @PARAM_6, @PARAM_7, @PARAM_8, @PARAM_9, @PARAM_10, @PARAM_11)"
@@ -142,6 +146,7 @@ Partial Public Class DATABASE
 
         q = "select * from " + nometabella + ""
 
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(q, connessione)
 
         query = "insert into " + nometabella + " (" + nomeelencocolonne + ") values (@PARAM_1, @PARAM_2, @PARAM_3, @PARAM_4, @PARAM_5, @PARAM_6, @PARAM_7, @PARAM_8, @PARAM_9, @PARAM_10, @PARAM_11, @PARAM_12)"
@@ -173,6 +178,7 @@ Partial Public Class DATABASE
 
         q = "select * from " + nometabella + ""
 
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(q, connessione)
 
         query = "insert into " + nometabella + " (" + nomeelencocolonne + ") values (@PARAM_1, @PARAM_2, @PARAM_3, @PARAM_4, @PARAM_5, @PARAM_6, @PARAM_7, @PARAM_8, @PARAM_9, @PARAM_10, @PARAM_11, @PARAM_12, @PARAM_13)"
@@ -205,6 +211,7 @@ Partial Public Class DATABASE
 
         q = "select * from " + nometabella + ""
 
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(q, connessione)
 
         query = "insert into " + nometabella + " (" + nomeelencocolonne + ") values (@PARAM_1, @PARAM_2, @PARAM_3, @PARAM_4, @PARAM_5, @PARAM_6, @PARAM_7, @PARAM_8, @PARAM_9, @PARAM_10, @PARAM_11, @PARAM_12, @PARAM_13, @PARAM_14)"
@@ -238,6 +245,7 @@ Partial Public Class DATABASE
 
         q = "select * from " + nometabella + ""
 
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(q, connessione)
 
         query = "insert into " + nometabella + " (" + nomeelencocolonne + ") values (@PARAM_1, @PARAM_2, @PARAM_3, @PARAM_4, @PARAM_5, @PARAM_6, @PARAM_7, @PARAM_8, @PARAM_9, @PARAM_10, @PARAM_11, @PARAM_12, @PARAM_13, @PARAM_14, @PARAM_15)"
@@ -272,6 +280,7 @@ Partial Public Class DATABASE
 
         q = "select * from " + nometabella + ""
 
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(q, connessione)
 
         query = "insert into " + nometabella + " (" + nomeelencocolonne + ") values (@PARAM_1, @PARAM_2, @PARAM_3, @PARAM_4, @PARAM_5, @PARAM_6, @PARAM_7, @PARAM_8, @PARAM_9, @PARAM_10, @PARAM_11, @PARAM_12, @PARAM_13, @PARAM_14, @PARAM_15, @PARAM_16)"
@@ -308,6 +317,7 @@ Partial Public Class DATABASE
 
         q = "select * from " + nometabella + ""
 
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(q, connessione)
 
         ' The placeholder list and the seventeen AddWithValue calls below must stay in step. A

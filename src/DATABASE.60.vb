@@ -251,6 +251,7 @@ Partial Public Class DATABASE
         Dim stringa_query As String
         stringa_query = "select * from " + nometabella + ""
         'IMPOSTIAMO IL COMANDO PER L'ESECUZIONE DELLA QUERY
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(stringa_query, connessione)
         ' comando gets a new SqlCeCommand on every call, so its Parameters collection starts
         ' empty. The 231 parameters added below therefore never clash with names left over from an

@@ -100,6 +100,7 @@ Partial Public Class DATABASE
         ' is why all 234 parameters below are added again on every call, and why nothing from an
         ' earlier call can leak into this one. The connection must already be open when
         ' ExecuteNonQuery runs further down. Nothing here opens it.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(var, connessione)
 
         ' The text is built as pairs of name plus " = @PARAM_N" joined by commas, then a single

@@ -11,6 +11,7 @@ Partial Public Class DATABASE
         Dim comandostring As String = "select * from " & nometabella & ""
         ' A fresh command starts with an empty Parameters collection, so names added by an earlier
         ' call cannot clash with or duplicate the ones added below.
+        If comando IsNot Nothing Then comando.Dispose()
         Me.comando = New SqlCeCommand(comandostring, Me.connessione)
         Dim queryinserimento As String
 
@@ -55,6 +56,7 @@ Partial Public Class DATABASE
     ''' </summary>
     Public Sub Inserisci_19(ByVal nometabella As String, ByVal nomeelencocolonne As String, ByVal PARAM_1 As Object, ByVal PARAM_2 As Object, ByVal PARAM_3 As Object, ByVal PARAM_4 As Object, ByVal PARAM_5 As Object, ByVal PARAM_6 As Object, ByVal PARAM_7 As Object, ByVal PARAM_8 As Object, ByVal PARAM_9 As Object, ByVal PARAM_10 As Object, ByVal PARAM_11 As Object, ByVal PARAM_12 As Object, ByVal PARAM_13 As Object, ByVal PARAM_14 As Object, ByVal PARAM_15 As Object, ByVal PARAM_16 As Object, ByVal PARAM_17 As Object, ByVal PARAM_18 As Object, ByVal PARAM_19 As Object)
         Dim comandostring As String = "select * from " & nometabella & ""
+        If comando IsNot Nothing Then comando.Dispose()
         Me.comando = New SqlCeCommand(comandostring, Me.connessione)
         Dim queryinserimento As String
 
@@ -94,6 +96,7 @@ Partial Public Class DATABASE
     ''' </summary>
     Public Sub Inserisci_20(ByVal nometabella As String, ByVal nomeelencocolonne As String, ByVal PARAM_1 As Object, ByVal PARAM_2 As Object, ByVal PARAM_3 As Object, ByVal PARAM_4 As Object, ByVal PARAM_5 As Object, ByVal PARAM_6 As Object, ByVal PARAM_7 As Object, ByVal PARAM_8 As Object, ByVal PARAM_9 As Object, ByVal PARAM_10 As Object, ByVal PARAM_11 As Object, ByVal PARAM_12 As Object, ByVal PARAM_13 As Object, ByVal PARAM_14 As Object, ByVal PARAM_15 As Object, ByVal PARAM_16 As Object, ByVal PARAM_17 As Object, ByVal PARAM_18 As Object, ByVal PARAM_19 As Object, ByVal PARAM_20 As Object)
         Dim comandostring As String = "select * from " & nometabella & ""
+        If comando IsNot Nothing Then comando.Dispose()
         Me.comando = New SqlCeCommand(comandostring, Me.connessione)
         Dim queryinserimento As String
 
@@ -132,6 +135,7 @@ Partial Public Class DATABASE
     ''' </summary>
     Public Sub Inserisci_21(ByVal nometabella As String, ByVal nomeelencocolonne As String, ByVal PARAM_1 As Object, ByVal PARAM_2 As Object, ByVal PARAM_3 As Object, ByVal PARAM_4 As Object, ByVal PARAM_5 As Object, ByVal PARAM_6 As Object, ByVal PARAM_7 As Object, ByVal PARAM_8 As Object, ByVal PARAM_9 As Object, ByVal PARAM_10 As Object, ByVal PARAM_11 As Object, ByVal PARAM_12 As Object, ByVal PARAM_13 As Object, ByVal PARAM_14 As Object, ByVal PARAM_15 As Object, ByVal PARAM_16 As Object, ByVal PARAM_17 As Object, ByVal PARAM_18 As Object, ByVal PARAM_19 As Object, ByVal PARAM_20 As Object, ByVal PARAM_21 As Object)
         Dim comandostring As String = "select * from " & nometabella & ""
+        If comando IsNot Nothing Then comando.Dispose()
         Me.comando = New SqlCeCommand(comandostring, Me.connessione)
         Dim queryinserimento As String
 
@@ -171,6 +175,7 @@ Partial Public Class DATABASE
     ''' </summary>
     Public Sub Inserisci_22(ByVal nometabella As String, ByVal nomeelencocolonne As String, ByVal PARAM_1 As Object, ByVal PARAM_2 As Object, ByVal PARAM_3 As Object, ByVal PARAM_4 As Object, ByVal PARAM_5 As Object, ByVal PARAM_6 As Object, ByVal PARAM_7 As Object, ByVal PARAM_8 As Object, ByVal PARAM_9 As Object, ByVal PARAM_10 As Object, ByVal PARAM_11 As Object, ByVal PARAM_12 As Object, ByVal PARAM_13 As Object, ByVal PARAM_14 As Object, ByVal PARAM_15 As Object, ByVal PARAM_16 As Object, ByVal PARAM_17 As Object, ByVal PARAM_18 As Object, ByVal PARAM_19 As Object, ByVal PARAM_20 As Object, ByVal PARAM_21 As Object, ByVal PARAM_22 As Object)
         Dim comandostring As String = "select * from " & nometabella & ""
+        If comando IsNot Nothing Then comando.Dispose()
         Me.comando = New SqlCeCommand(comandostring, Me.connessione)
         Dim queryinserimento As String
 
@@ -211,6 +216,7 @@ Partial Public Class DATABASE
     ''' </summary>
     Public Sub Inserisci_23(ByVal nometabella As String, ByVal nomeelencocolonne As String, ByVal PARAM_1 As Object, ByVal PARAM_2 As Object, ByVal PARAM_3 As Object, ByVal PARAM_4 As Object, ByVal PARAM_5 As Object, ByVal PARAM_6 As Object, ByVal PARAM_7 As Object, ByVal PARAM_8 As Object, ByVal PARAM_9 As Object, ByVal PARAM_10 As Object, ByVal PARAM_11 As Object, ByVal PARAM_12 As Object, ByVal PARAM_13 As Object, ByVal PARAM_14 As Object, ByVal PARAM_15 As Object, ByVal PARAM_16 As Object, ByVal PARAM_17 As Object, ByVal PARAM_18 As Object, ByVal PARAM_19 As Object, ByVal PARAM_20 As Object, ByVal PARAM_21 As Object, ByVal PARAM_22 As Object, ByVal PARAM_23 As Object)
         Dim comandostring As String = "select * from " & nometabella & ""
+        If comando IsNot Nothing Then comando.Dispose()
         Me.comando = New SqlCeCommand(comandostring, Me.connessione)
         Dim queryinserimento As String
 
@@ -252,6 +258,7 @@ Partial Public Class DATABASE
     ''' </summary>
     Public Sub Inserisci_24(ByVal nometabella As String, ByVal nomeelencocolonne As String, ByVal PARAM_1 As Object, ByVal PARAM_2 As Object, ByVal PARAM_3 As Object, ByVal PARAM_4 As Object, ByVal PARAM_5 As Object, ByVal PARAM_6 As Object, ByVal PARAM_7 As Object, ByVal PARAM_8 As Object, ByVal PARAM_9 As Object, ByVal PARAM_10 As Object, ByVal PARAM_11 As Object, ByVal PARAM_12 As Object, ByVal PARAM_13 As Object, ByVal PARAM_14 As Object, ByVal PARAM_15 As Object, ByVal PARAM_16 As Object, ByVal PARAM_17 As Object, ByVal PARAM_18 As Object, ByVal PARAM_19 As Object, ByVal PARAM_20 As Object, ByVal PARAM_21 As Object, ByVal PARAM_22 As Object, ByVal PARAM_23 As Object, ByVal PARAM_24 As Object)
         Dim comandostring As String = "select * from " & nometabella & ""
+        If comando IsNot Nothing Then comando.Dispose()
         Me.comando = New SqlCeCommand(comandostring, Me.connessione)
         Dim queryinserimento As String
 

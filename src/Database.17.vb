@@ -115,6 +115,7 @@ Partial Public Class DATABASE
         Dim query_select As String = "select * from " & nometabella & ""
         ' A new command is created on each call, so the parameters from an earlier insert are
         ' never carried into this one.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlServerCe.SqlCeCommand(query_select, connessione)
         ' Table name and column list go into the SQL text unchanged. The 72 placeholders are bound
         ' by position to the 72 listed columns.

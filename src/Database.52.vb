@@ -106,6 +106,7 @@ Partial Public Class DATABASE
             ' ExecuteNonQuery throws, and the user only sees the message box. Each call replaces
             ' comando with a new object. That object still holds this call's 162 parameters after
             ' the Sub returns.
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(stringa_comando, connessione)
 
             ' The table and column names are joined into the SQL text as written, and only the

@@ -71,6 +71,7 @@ Partial Public Class DATABASE
             ' A new command is built on each call, so its parameter collection starts empty.
             ' Reusing the old command would make the @PARAM_n names below collide with those from
             ' the previous call.
+            If comando IsNot Nothing Then comando.Dispose()
             comando = New SqlCeCommand(sqlString, connessione)
             ' Example: with nometabella "T", names "A", "B", … for the 78 columns and key "K",
             ' this builds "update T set A = @PARAM_1,B = @PARAM_2,… where K = @PARAM_WHERE". The

@@ -13,6 +13,7 @@ Partial Public Class DATABASE
         str = "select * from " & nometabella & ""
         ' A fresh command starts with an empty Parameters collection. Reusing the previous command
         ' would add a second @PARAM_1 on top of the first.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(str, connessione)
         Dim SQL As String
         ' Only the values are bound as parameters. The table name and the column list go into the
@@ -92,6 +93,7 @@ Partial Public Class DATABASE
         Dim str As String
         str = "select * from " & nometabella & ""
         ' A new command each call keeps the parameters from an earlier call off this one.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(str, connessione)
         Dim SQL As String
         ' The table name and column list are inserted as text, while the 52 values stay bound as
@@ -166,6 +168,7 @@ Partial Public Class DATABASE
         str = "select * from " & nometabella & ""
         ' A new command each call means no parameter from an earlier call is carried into this
         ' one.
+        If comando IsNot Nothing Then comando.Dispose()
         comando = New SqlCeCommand(str, connessione)
         Dim SQL As String
         ' The table name and column list are inserted as text, while the 53 values stay bound as
