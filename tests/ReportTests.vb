@@ -26,8 +26,11 @@ Public Class ReportTests
         For Each periodo In periodi
             db.cambia_periodo(periodo.Key)
             Dim attese = Enumerable.Range(0, date_righe.Length).Where(Function(i) date_righe(i) >= periodo.Value(0) AndAlso date_righe(i) <= periodo.Value(1)).Select(Function(i) "C" & i)
-            Dim dati = db.gestisci_dati_temporali("data", Giorno(periodo.Value(0)), Giorno(periodo.Value(1)), "cliente", "vendite", "tipo = 'A'", "order by ID", False, "")
-            Assert.Equal(String.Join(",", attese), Righe(dati, "vendite", "cliente"))
+            Dim da As String = Giorno(periodo.Value(0)), a As String = Giorno(periodo.Value(1))
+            Assert.Equal(String.Join(",", attese), Righe(db.gestisci_dati_temporali("data", da, a, "cliente", "vendite", "tipo = 'A'", "order by ID", False, ""), "vendite", "cliente"))
+            Assert.Equal(String.Join(",", attese), Righe(db.gestisci_dati_temporali2("data", da, a, "cliente", "vendite", "tipo = 'A'", "order by ID", False, ""), "vendite", "cliente"))
+            Assert.Equal(String.Join(",", attese), Righe(db.gestisci_dati_temporali3("data", da, a, "cliente", "vendite", "order by ID", False, ""), "vendite", "cliente"))
+            Assert.Equal(String.Join(",", attese.Reverse()), Righe(db.gestione_andamento_per_date_con_where("data", da, a, "cliente", "vendite", "tipo", "A", "ID"), "vendite", "cliente"))
         Next
     End Sub
 

@@ -15,6 +15,9 @@ Public Class ValoriTests
         Assert.Equal("0", db.selezione_con_where_rsituiscevalore_con_ZERO("nome", "clienti", "ID", 9))
         Assert.Equal({"Rossi", "Roma", Nothing}, db.ottienidati("nome, citta", "clienti", "ID", 1))
         Assert.Equal({"Verdi", Nothing, Nothing}, db.ottieni_stringhe("nome, citta", "clienti", "ID", "2"))
+        Dim scelta As New ComboBox() With {.Text = "Bianchi"}
+        Assert.Equal("Bianchi", db.selezione_con_where_classico_valore(scelta, "nome", "clienti", "ID", "4"))
+        Assert.Equal(ConnectionState.Closed, db.connessione.State)
     End Sub
 
     <Fact>
