@@ -353,7 +353,7 @@ Partial Public Class DATABASE
 
         ultimo_id = 0
         For Each riga As DataRow In MioDataSet.Tables("soggetti").Rows
-            If Not IsDBNull(riga.Item(0)) AndAlso CInt(Val(riga.Item(0))) > ultimo_id Then ultimo_id = CInt(Val(riga.Item(0)))
+            If Not IsDBNull(riga.Item(0)) Then ultimo_id = Math.Max(ultimo_id, CInt(Val(riga.Item(0))))
         Next
 
         ultimo_id = ultimo_id + 1
@@ -364,8 +364,6 @@ Partial Public Class DATABASE
             codice_progressivo = "00" & ultimo_id
         ElseIf ultimo_id > 999 And ultimo_id <= 9999 Then
             codice_progressivo = "0" & ultimo_id
-        ElseIf ultimo_id > 9999 And ultimo_id <= 99999 Then
-            codice_progressivo = ultimo_id
         Else
             codice_progressivo = ultimo_id
         End If
