@@ -100,9 +100,9 @@ Partial Public Class DATABASE
 
         If stato_stato = Stato.tutti Then
             ' The outer select applies nome_elenco_colonneSUM to the union as a derived table.
-            ' UNION removes duplicates before that outer list is evaluated, so a row present
-            ' identically in both tables counts once.
-            comando = New SqlCeCommand("select " & nome_elenco_colonneSUM & " FROM (select " & nome_elenco_colonne & " FROM " & nometabella & " where " & nomecolonna_con_where & " =@valore_where " & stringa_periodo & " UNION select " & nome_elenco_colonne_UNI & " FROM " & nometabella_UNI & " where " & nomecolonna_con_where_UNI & " =@valore_where_UNI " & stringa_periodo & " ) order by " & orderby & "", connessione)
+            ' UNION ALL keeps duplicates before that outer list is evaluated, so a row present
+            ' identically in both tables counts in each.
+            comando = New SqlCeCommand("select " & nome_elenco_colonneSUM & " FROM (select " & nome_elenco_colonne & " FROM " & nometabella & " where " & nomecolonna_con_where & " =@valore_where " & stringa_periodo & " UNION ALL select " & nome_elenco_colonne_UNI & " FROM " & nometabella_UNI & " where " & nomecolonna_con_where_UNI & " =@valore_where_UNI " & stringa_periodo & " ) order by " & orderby & "", connessione)
             comando.Parameters.AddWithValue("@valore_where", If(colonna_uguaglianza_where, ""))
             comando.Parameters.AddWithValue("@valore_where_UNI", If(colonna_uguaglianza_where_UNI, ""))
             If stato_periodo = Periodo.da_a Then
@@ -110,7 +110,6 @@ Partial Public Class DATABASE
                 comando.Parameters.AddWithValue("@data_a", If(_Valore_data_A, ""))
             End If
             MioDataAdapter = New SqlCeDataAdapter(comando)
-            MsgBox(comando.CommandText.ToString)
             MioDataAdapter.Fill(MioDataSet, nometabella)
             MioDataSet.Tables(nometabella).Columns.Add(" ", GetType(Boolean), "").SetOrdinal(0)
 

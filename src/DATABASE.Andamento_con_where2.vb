@@ -82,7 +82,6 @@ Partial Public Class DATABASE
             End If
 
 
-            MsgBox(comando.CommandText.ToString)
 
             MioDataAdapter = New SqlCeDataAdapter(comando)
 
@@ -98,8 +97,8 @@ Partial Public Class DATABASE
 
 
     ''' <summary>
-    ''' This has the same filtering as gestione_andamento_per_date_con_where2, but it shows no
-    ''' message and uses a fixed table name.
+    ''' This has the same filtering as gestione_andamento_per_date_con_where2, but it uses a fixed
+    ''' table name.
     ''' </summary>
     Public Function gestione_andamento_per_date_con_where2_embedded(ByVal _nome_colonnaDATA As String, _
         ByVal _Valore_data_DA As Object, ByVal _Valore_data_A As Object, ByVal nome_elenco_colonne As String, _

@@ -53,7 +53,6 @@ Partial Public Class DATABASE
                 comando.Parameters.AddWithValue("@data_a", If(_Valore_data_A, ""))
             End If
             MioDataAdapter = New SqlCeDataAdapter(comando)
-            MsgBox("3   -  " & comando.CommandText.ToString)
             Try
                 ' Filling under nometabella is what lets Tables(nometabella) find the result
                 ' below.

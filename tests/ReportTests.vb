@@ -31,6 +31,8 @@ Public Class ReportTests
             Assert.Equal(String.Join(",", attese), Righe(db.gestisci_dati_temporali2("data", da, a, "cliente", "vendite", "tipo = 'A'", "order by ID", False, ""), "vendite", "cliente"))
             Assert.Equal(String.Join(",", attese), Righe(db.gestisci_dati_temporali3("data", da, a, "cliente", "vendite", "order by ID", False, ""), "vendite", "cliente"))
             Assert.Equal(String.Join(",", attese.Reverse()), Righe(db.gestione_andamento_per_date_con_where("data", da, a, "cliente", "vendite", "tipo", "A", "ID"), "vendite", "cliente"))
+            Assert.Equal(String.Join(",", attese.Reverse()), Righe(db.gestione_andamento_per_date_con_where("data", da, a, "cliente", "vendite", "tipo", "A", "ID", False, ""), "vendite", "cliente"))
+            Assert.Equal(String.Join(",", attese), Righe(db.gestione_andamento_per_date_con_where2("data", da, a, "cliente", "vendite", "tipo", "A", "cliente"), "vendite", "cliente"))
         Next
     End Sub
 
@@ -89,5 +91,8 @@ Public Class ReportTests
         Assert.Equal(GetType(Boolean), tabella.Columns(0).DataType)
         Assert.Equal("Bianchi,Rossi", Righe(tabella.DataSet, "vendite", "cliente"))
         Assert.Equal("3,15", Righe(tabella.DataSet, "vendite", "totale"))
+        db.Inserisci_5("acquisti", "ID, cliente, tipo, data, importo", 3, "Rossi", "B", oggi, 10)
+        Dim tutte = db.gestione_andamento_per_date_con_where_UNION_ALL("data", "", "", "sum(importo) as totale", "importo", "vendite", "tipo", "A", "importo", "acquisti", "tipo", "B", "totale")
+        Assert.Equal("28", Righe(tutte, "vendite", "totale"))
     End Sub
 End Class
