@@ -358,7 +358,9 @@ Partial Public Class DATABASE
 
         ultimo_id = ultimo_id + 1
 
-        If ultimo_id <= 99 Then
+        If ultimo_id <= 9 Then
+            codice_progressivo = "0000" & ultimo_id
+        ElseIf ultimo_id > 9 And ultimo_id <= 99 Then
             codice_progressivo = "000" & ultimo_id
         ElseIf ultimo_id > 99 And ultimo_id <= 999 Then
             codice_progressivo = "00" & ultimo_id

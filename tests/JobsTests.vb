@@ -43,13 +43,13 @@ Public Class JobsTests
         For Each n In {76, 162, 196, 223}
             Dim colonne = Enumerable.Range(1, n).Select(Function(i) "c" & i).ToArray()
             Esegui(db, "create table t" & n & " (codice nvarchar(10), " & String.Join(" int, ", colonne) & " int)")
-            Esegui(db, "insert into t" & n & " (codice) values ('0001')")
-            Esegui(db, "insert into t" & n & " (codice) values ('0002')")
+            Esegui(db, "insert into t" & n & " (codice) values ('00001')")
+            Esegui(db, "insert into t" & n & " (codice) values ('00002')")
             Dim argomenti As New List(Of Object) From {"t" & n}
             For Each colonna In colonne
                 argomenti.AddRange({colonna, 7})
             Next
-            argomenti.AddRange({"codice", "0002"})
+            argomenti.AddRange({"codice", "00002"})
             GetType(Database.DATABASE).GetMethod("modifica_" & n).Invoke(db, argomenti.ToArray())
             Assert.Equal(",7", Righe(db.selezione("c" & n, "t" & n), "t" & n, "c" & n))
         Next

@@ -25,7 +25,7 @@ Public Class ValoriTests
         Dim db = ConRighe()
         Assert.Equal(4, db.leggere_ultimo_id("clienti", "ID"))
         Assert.Equal(5, db.leggere_ultimo_id_piu_uno("clienti", "ID"))
-        Assert.Equal("0005", db.numero_progressivo_codice("clienti", "ID"))
+        Assert.Equal("00005", db.numero_progressivo_codice("clienti", "ID"))
     End Sub
 
     <Fact>
@@ -33,7 +33,7 @@ Public Class ValoriTests
         Dim db = NuovoDatabase(TabellaClienti)
         Assert.Equal(1, db.leggere_ultimo_id("clienti", "ID"))
         Assert.Equal(1, db.leggere_ultimo_id_piu_uno("clienti", "ID"))
-        Assert.Equal("0001", db.numero_progressivo_codice("clienti", "ID"))
+        Assert.Equal("00001", db.numero_progressivo_codice("clienti", "ID"))
         For i As Integer = 1 To 120
             db.Inserisci_1("clienti", "ID", i)
         Next
