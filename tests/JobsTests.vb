@@ -39,7 +39,7 @@ Public Class JobsTests
         Dim dati = db.selezione_orderby("nome, citta", "clienti")
         Assert.Equal("Rossi,Neri,Verdi", Righe(dati, "clienti", "nome"))
         Assert.Equal("Roma,Napoli,Roma", Righe(dati, "clienti", "citta"))
-        ' The methods with one parameter a column, here on a text key such as numero_progressivo_codice gives.
+        ' The wide update methods, one value to each column, keyed on a text code of the form numero_progressivo_codice gives.
         For Each n In {76, 162, 196, 223}
             Dim colonne = Enumerable.Range(1, n).Select(Function(i) "c" & i).ToArray()
             Esegui(db, "create table t" & n & " (codice nvarchar(10), " & String.Join(" int, ", colonne) & " int)")
